@@ -1,0 +1,3 @@
+Partial Public Class Template1
+
+End Class
