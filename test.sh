@@ -1,0 +1,22 @@
+#!/usr/bin/env bash
+# Builds everything, rebuilds the test database from db/ and runs the tests under Xvfb.
+# The last line is "N passed, N failed"; the exit status is non-zero when a test fails.
+set -uo pipefail
+cd "$(dirname "$0")"
+export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+
+fail() { echo "$1"; echo "0 passed, 0 failed"; exit 1; }
+
+db/setup.sh h1210ne_test --fresh || fail "the test database could not be set up"
+dotnet build H1210NE.slnx -nologo -v q -clp:ErrorsOnly || fail "the build failed"
+
+out=$(mktemp)
+xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/H1210NE.Tests.vbproj --no-build -nologo "$@" 2>&1 | tee "$out"
+status=${PIPESTATUS[0]}
+summary=$(grep -E "^(Passed|Failed)!" "$out" | tail -1)
+passed=$(sed -E 's/.*Passed: *([0-9]+).*/\1/' <<<"$summary")
+failed=$(sed -E 's/.*Failed: *([0-9]+),.*/\1/' <<<"$summary")
+rm -f "$out"
+[ -n "$summary" ] || { passed=0; failed=0; [ "$status" -ne 0 ] || status=1; }
+echo "${passed} passed, ${failed} failed"
+exit "$status"

@@ -1,0 +1,32 @@
+'******************************************************
+'NOTE         : テスト共通：テスト用ＤＢ（INI\初期設定.xml の接続）への読み書き
+'******************************************************
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module TestDB
+
+    '■ The program's folder as the tests see it: the test output, where INI\ lies.
+    Public ReadOnly mstrPATH As String = AppDomain.CurrentDomain.BaseDirectory
+
+    '■ A common DB object started as the form starts it.
+    Public Function FncCommDB() As clsCommDB.mclsCommDB
+        Dim objCommDB As New clsCommDB.mclsCommDB()
+        objCommDB.mstrPATH = mstrPATH
+        objCommDB.mstrPGMID = "TEST"
+        Assert.True(objCommDB.pfc共通開始())
+        Return objCommDB
+    End Function
+
+    '■ Runs one query on the test database and returns its first value.
+    Public Function FncScalar(ByVal strSQL As String) As Object
+        Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
+        Try
+            Using cmd As New OracleCommand(strSQL, objCommDB.mcnnMate)
+                Return cmd.ExecuteScalar()
+            End Using
+        Finally
+            objCommDB.mcnnMate.Close()
+        End Try
+    End Function
+
+End Module
