@@ -7,8 +7,11 @@ export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 
 fail() { echo "$1"; echo "0 passed, 0 failed"; exit 1; }
 
-db/setup.sh h1210ne_test --fresh || fail "the test database could not be set up"
+# H1210NE_TEST_DB names another test database, so that two checkouts can test side by side.
+DB=${H1210NE_TEST_DB:-h1210ne_test}
+db/setup.sh "$DB" --fresh || fail "the test database could not be set up"
 dotnet build H1210NE.slnx -nologo -v q -clp:ErrorsOnly || fail "the build failed"
+sed -i "s/Database=h1210ne_test;/Database=$DB;/" tests/bin/Debug/net48/INI/初期設定.xml
 
 out=$(mktemp)
 xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/H1210NE.Tests.vbproj --no-build -nologo "$@" 2>&1 | tee "$out"

@@ -19,10 +19,26 @@ Public Module TestDB
 
     '■ Runs one query on the test database and returns its first value.
     Public Function FncScalar(ByVal strSQL As String) As Object
+        Return FncRun(strSQL, Function(cmd) cmd.ExecuteScalar())
+    End Function
+
+    '■ Runs one statement on the test database (seeding a case) and returns the rows it touched.
+    Public Function FncExec(ByVal strSQL As String) As Integer
+        Return CInt(FncRun(strSQL, Function(cmd) cmd.ExecuteNonQuery()))
+    End Function
+
+    '■ Reads the rows of one query on the test database.
+    Public Function FncTable(ByVal strSQL As String) As DataTable
+        Dim dtb As New DataTable()
+        FncRun(strSQL, Function(cmd) New OracleDataAdapter(cmd).Fill(dtb))
+        Return dtb
+    End Function
+
+    Private Function FncRun(ByVal strSQL As String, ByVal fnc As Func(Of OracleCommand, Object)) As Object
         Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
         Try
             Using cmd As New OracleCommand(strSQL, objCommDB.mcnnMate)
-                Return cmd.ExecuteScalar()
+                Return fnc(cmd)
             End Using
         Finally
             objCommDB.mcnnMate.Close()
