@@ -11,7 +11,7 @@ fail() { echo "$1"; echo "0 passed, 0 failed"; exit 1; }
 DB=${H1210NE_TEST_DB:-h1210ne_test}
 db/setup.sh "$DB" --fresh || fail "the test database could not be set up"
 dotnet build H1210NE.slnx -nologo -v q -clp:ErrorsOnly || fail "the build failed"
-sed -i "s/Database=h1210ne_test;/Database=$DB;/" tests/bin/Debug/net48/INI/初期設定.xml
+sed -i -E "s/Database=[^;]*;/Database=$DB;/" tests/bin/Debug/net48/INI/初期設定.xml
 
 out=$(mktemp)
 xvfb-run -a -s "-screen 0 1280x1024x24" dotnet test tests/H1210NE.Tests.vbproj --no-build -nologo "$@" 2>&1 | tee "$out"
