@@ -3,38 +3,38 @@ Imports System.Text
 Partial Public Class FrmH1210NE
     Inherits System.Windows.Forms.Form
 
-    Private WithEvents txt税分類3_1_売価 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税抜売価3_1 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税込売価3_1 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税分類3_2_売価 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税抜売価3_2 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税込売価3_2 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税分類2_1_原価 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税抜原価2_1 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税込原価2_1 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税分類2_1_売価 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税抜売価2_1 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税込売価2_1 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税分類2_2_売価 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税抜売価2_2 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt税込売価2_2 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt仕入先名3 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt仕入先3 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt仕入先名2 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt仕入先2 As WelvolorTextBox.WelvolorTextBox
+    Private WithEvents txt税分類3_1_売価 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税抜売価3_1 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税込売価3_1 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税分類3_2_売価 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税抜売価3_2 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税込売価3_2 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税分類2_1_原価 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税抜原価2_1 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税込原価2_1 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税分類2_1_売価 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税抜売価2_1 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税込売価2_1 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税分類2_2_売価 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税抜売価2_2 As NnsTextBox.NnsTextBox
+    Private WithEvents txt税込売価2_2 As NnsTextBox.NnsTextBox
+    Private WithEvents txt仕入先名3 As NnsTextBox.NnsTextBox
+    Private WithEvents txt仕入先3 As NnsTextBox.NnsTextBox
+    Private WithEvents txt仕入先名2 As NnsTextBox.NnsTextBox
+    Private WithEvents txt仕入先2 As NnsTextBox.NnsTextBox
     Private WithEvents Template売価Sub As Template売価SUB
-    Private WithEvents txtSYCATA_10 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_9 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_8 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_7 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_6 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_5 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_4 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_3 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_2 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txtSYCATA_1 As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt発注コード As WelvolorTextBox.WelvolorTextBox
-    Private WithEvents txt発注継続フラグ As WelvolorTextBox.WelvolorTextBox
+    Private WithEvents txtSYCATA_10 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_9 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_8 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_7 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_6 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_5 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_4 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_3 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_2 As NnsTextBox.NnsTextBox
+    Private WithEvents txtSYCATA_1 As NnsTextBox.NnsTextBox
+    Private WithEvents txt発注コード As NnsTextBox.NnsTextBox
+    Private WithEvents txt発注継続フラグ As NnsTextBox.NnsTextBox
 
     ''' <summary>
     ''' Arrays declared with this value as their bound get 163 slots (0 to 162). Field initializers
