@@ -131,14 +131,14 @@ Namespace clsSYOHN
         '******************************************************
         'NAME         : FncAuto_JAN_Get
         'NOTE         : 会社 mintKaisya の次の商品コード
-        '               intJanHead が 0 なら最大コード＋１、それ以外は intJanHead で始まる
+        '               intJanHead が 0 なら最大コード＋１、それ以外は「2」で始まる
         '               ＪＡＮ１３桁の最大の次（チェックデジット付き）
         '******************************************************
         Public Function FncAuto_JAN_Get(ByVal intJanHead As Integer) As Long
             Const strMAX As String = "SELECT COALESCE(MAX(CD), :P1) FROM SYOHN WHERE KAISYA = :P0 AND CD >= :P1 AND CD < :P2"
             If intJanHead = 0 Then Return CLng(FncDataTable_Get(strMAX, mintKaisya, 0L, Long.MaxValue).Rows(0)(0)) + 1
-            Dim lngLow As Long = CLng(CStr(intJanHead).PadRight(13, "0"c))
-            Dim lngBody As Long = CLng(FncDataTable_Get(strMAX, mintKaisya, lngLow, lngLow + CLng(10 ^ (13 - CStr(intJanHead).Length))).Rows(0)(0)) \ 10 + 1
+            Const lngLow As Long = 2000000000000
+            Dim lngBody As Long = CLng(FncDataTable_Get(strMAX, mintKaisya, lngLow, lngLow + 1000000000000).Rows(0)(0)) \ 10 + 1
             Dim intSum As Integer = 0
             For i As Integer = 0 To 11
                 intSum += CInt(CStr(lngBody).Substring(i, 1)) * If(i Mod 2 = 0, 1, 3)
