@@ -2,7 +2,7 @@
 # Starts the screen: the database up (loaded once), the build, then the window on $DISPLAY.
 set -euo pipefail
 cd "$(dirname "$0")"
-export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1 FONTCONFIG_FILE="$PWD/fonts.conf"
 
 db/setup.sh h1210ne
 if [ ! -f src/ModH1210NE_Main.vb ]; then

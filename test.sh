@@ -3,7 +3,7 @@
 # The last line is "N passed, N failed"; the exit status is non-zero when a test fails.
 set -uo pipefail
 cd "$(dirname "$0")"
-export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1 FONTCONFIG_FILE="$PWD/fonts.conf"
 
 fail() { echo "$1"; echo "0 passed, 0 failed"; exit 1; }
 

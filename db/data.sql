@@ -111,12 +111,12 @@ INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES
 -- ==== end masters ====
 
 -- ==== products ====
--- Company 1, stores 1 and 2: three products of supplier 1 (department 1, class 1, maker 1) and
--- the set 2000000000015 (= 1 x 4900000000016 + 2 x 4900000000023). S = tax-included (10%).
+-- Company 1, stores 1 and 2: three products of supplier 1 (department 2, class 1, maker 1, tax
+-- class 1) and the set 2000000000015 (= 1 x 4900000000016 + 2 x 4900000000023). S = tax-included (10%).
 INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, KANA, BUMON, CLASS, MAKER, SIIRE, UKIN, UKINS, DKIN, DKINS, GENKA,
-                   SETKUB, ZKOSU, SETDATE, TANTO, TNMTNO, PGMID)
-SELECT 1, T.TENPO, P.CD, P.NM, P.KANA, 1, 1, 1, 1, P.UKIN, P.UKINS, P.DKIN, P.DKINS, P.DKIN, P.SETKUB, P.ZKOSU,
-       20240401, 1, 0, 'SEED'
+                   SETKUB, ZKOSU, SETDATE, TANTO, TNMTNO, PGMID, TAXNO, TAXNO2, TAXNO_D)
+SELECT 1, T.TENPO, P.CD, P.NM, P.KANA, 2, 1, 1, 1, P.UKIN, P.UKINS, P.DKIN, P.DKINS, P.DKIN, P.SETKUB, P.ZKOSU,
+       20240401, 1, 0, 'SEED', 1, 1, 1
 FROM (VALUES (1), (2)) AS T (TENPO)
 CROSS JOIN (VALUES
  (4900000000016, '緑茶　５００ｍｌ', 'ﾘｮｸﾁｬ 500ML', 100, 110, 60, 66, 0, 24),

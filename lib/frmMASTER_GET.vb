@@ -135,6 +135,7 @@ Namespace frmMASTER_GET
         End Sub
 
         '■ 版：2.0 から表示順 intDispSort_* を受け取る（呼出し元は点を除いて 2000 以上を見る）
+        '  Mono の Control.ProductVersion は起動したプログラムの版を返すので、この画面の版をここで持つ
         Public Shadows ReadOnly Property ProductVersion As String
             Get
                 Return "2.0.0.0"

@@ -236,4 +236,10 @@ Partial Public Class FrmH1210NE
 
     End Sub
 
+    '■ 売価％の１行を売価グリッドの行にする（行は１から）
+    Private Function fncRowToSyritu(ByVal r As DataRow, ByVal i As Integer) As SYRITU
+        Return New SYRITU With {.Line = i + 1, .BkKubn = CLng(r("SUB")), .KubnName = r("NM").ToString(),
+                                .Ritu = CDec(r("RITU")), .Ukins = CDec(r("UKINS")), .Ukin = CDec(r("UKIN"))}
+    End Function
+
 End Class

@@ -85,6 +85,16 @@ Partial Public Class FrmH1210NE
         End If
     End Sub
 
+    '■ 砂時計カーソルの表示（True）と解除（False）
+    Private Sub WaitCursor(ByVal blnWait As Boolean)
+        Me.Cursor = If(blnWait, Cursors.WaitCursor, Cursors.Default)
+    End Sub
+
+    '■ ラベル印刷プログラムの終了：プロセスを解放する
+    Private Sub ProcessExited(ByVal sender As Object, ByVal e As EventArgs)
+        DirectCast(sender, Process).Dispose()
+    End Sub
+
 
     ''' <summary>
     ''' Returns "0" for blank or whitespace-only text. Otherwise it strips separators, so "1,280"

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FrmH1210NE_画像
     Inherits System.Windows.Forms.Form
 

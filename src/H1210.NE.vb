@@ -14,7 +14,6 @@ Partial Public Class FrmH1210NE
     Inherits System.Windows.Forms.Form
 
 
-    Private Const 削除 As Integer = 3
 
     Private mblnChk_Cancel As Boolean
     Private mblnERR_On As Boolean
