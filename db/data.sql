@@ -58,7 +58,7 @@ INSERT INTO TANTO (KAISYA, CD, NM, TLEVEL, PASSWORD) VALUES
  (1, 2, '鈴木花子', 2, 5678);
 INSERT INTO MIXMT (KAISYA, TENPO, CD, NM) VALUES
  (1, 1, 1, 'よりどり２点'), (1, 1, 2, '３個セット'), (1, 2, 1, 'よりどり２点');
-INSERT INTO SYSTM (KAISYA, MULTI_TAX) VALUES (1, 1);
+INSERT INTO SYSTM (KAISYA, MULTI_TAX) VALUES (1, 0);
 -- Name lists: 3 季節, 6 サイズ, 8 カラー, 18 単位, 21 酒級, 40 売価区分 (VALUE1 = % of list price),
 -- 60 免税区分, 61-66 企画コード (SUB 0 = label title), 99 品番区分.
 INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports System.Runtime.InteropServices
 Imports H1210NE
 
 '******************************************************
@@ -50,6 +51,17 @@ Public Module FormHarness
         Next
     End Sub
 
+    <DllImport("libX11")>
+    Private Function XSetInputFocus(ByVal display As IntPtr, ByVal w As IntPtr, ByVal revert_to As Integer, ByVal time As IntPtr) As Integer
+    End Function
+
+    '■ ウィンドウマネージャーのない Xvfb では、画面を利用者が触った時と同じに X の入力先にする
+    Public Sub SubActivate(ByVal frm As Form)
+        Dim typ As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        XSetInputFocus(CType(typ.GetField("DisplayHandle", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), IntPtr), frm.Handle, 1, IntPtr.Zero)
+        SubPump()
+    End Sub
+
     '■ 画面の処理を進める
     Public Sub SubPump(Optional ByVal intCount As Integer = 10)
         For i As Integer = 1 To intCount
@@ -74,8 +86,15 @@ Public Module FormHarness
         SubPump()
     End Sub
 
+    '■ 画面の項目（名前で）
+    Public Function FncTxt(ByVal frm As Form, ByVal strName As String) As TextBox
+        Return DirectCast(frm.Controls.Find(strName, True)(0), TextBox)
+    End Function
+
     '■ 項目に入って値を入れ、Enter で次へ
-    Public Sub SubInput(ByVal frm As Form, ByVal txt As TextBox, ByVal strText As String)
+    Public Sub SubInput(ByVal frm As Form, ByVal strName As String, ByVal strText As String)
+        Dim txt As TextBox = FncTxt(frm, strName)
+        If Form.ActiveForm IsNot frm Then SubActivate(frm)
         txt.Focus()
         SubPump()
         txt.Text = strText
