@@ -37,9 +37,13 @@ Namespace clsCommDB
         '******************************************************
         'NAME         : pfc共通開始
         'NOTE         : 初期設定を読込み、ＤＢに接続する
+        '               通貨記号は日本語 Windows の地域設定と同じ \（画面は "\\#,##0" の表示を数値に戻す）
         'RETURES      : True:正常 False:異常
         '******************************************************
         Public Function pfc共通開始() As Boolean
+            Dim cul As Globalization.CultureInfo = CType(Globalization.CultureInfo.CurrentCulture.Clone(), Globalization.CultureInfo)
+            cul.NumberFormat.CurrencySymbol = "\"
+            Threading.Thread.CurrentThread.CurrentCulture = cul
             Try
                 Using stm As New FileStream(FncPath(Path.Combine("INI", mstrINI_FILE)), FileMode.Open, FileAccess.Read)
                     Xml初期設定 = CType(New XmlSerializer(GetType(cls初期設定)).Deserialize(stm), cls初期設定)
