@@ -467,6 +467,7 @@ Partial Public Class FrmH1210NE
 
         Else
             '登録処理エラー時
+            gtrnOracle.Rollback()
             gobjCommDB.FncGET_MSG(103, 110)
             ' The failure message takes store and product from the record rather than from
             ' gintTENPO/glngJAN.
