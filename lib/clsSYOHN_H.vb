@@ -49,17 +49,24 @@ Namespace clsSYOHN_H
 
         Public Sub Sub発注商品_新規_SQL(ByRef strSQL As String)
             SubBind_Clear()
-            strSQL = FncInsert_SQL("SYOHN_H", mudtSYOHN_H(0), AddressOf FncBind, Nothing)
+            strSQL = FncInsert_SQL("SYOHN_H", FncData_Bind(), AddressOf FncBind, Nothing)
         End Sub
 
         '■ mbln有効 の列と端末・ＰＧＭを mudtSYOHN_H(0) のキーの行に書く
         Public Sub Sub発注商品_変更_SQL(ByRef strSQL As String)
             SubBind_Clear()
             With mudtSYOHN_H(0)
-                strSQL = FncUpDate_SQL("SYOHN_H", mudtSYOHN_H(0), AddressOf FncBind, Function(c) FncFlag_Use(GetType(FLD_SYOHN_H), mbln有効, c, "TNMTNO", "PGMID"),
+                strSQL = FncUpDate_SQL("SYOHN_H", FncData_Bind(), AddressOf FncBind, Function(c) FncFlag_Use(GetType(FLD_SYOHN_H), mbln有効, c, "TNMTNO", "PGMID"),
                                        "KAISYA", .mintKAISYA, "TENPO", .mintTENPO, "CD", .mlngCD)
             End With
         End Sub
+
+        '■ 画面は発注コードを SQL の文字列の形（' を２つ）で渡す。値でバインドするので元に戻す
+        Private Function FncData_Bind() As Data
+            Dim udt As Data = mudtSYOHN_H(0)
+            If udt.mstrHCODE IsNot Nothing Then udt.mstrHCODE = udt.mstrHCODE.Replace("''", "'")
+            Return udt
+        End Function
 
         Public Sub Sub発注商品_削除_SQL_1(ByRef strSQL As String)
             SubBind_Clear()
