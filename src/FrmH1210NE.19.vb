@@ -677,10 +677,10 @@ Partial Public Class FrmH1210NE
             '履歴を消してしまう為削除 2015.12.11
             obj発注商品.mbln有効(F変更履歴) = Me.mbln有効(161)
             ' This runs whatever the flags are. The change-history flag is copied from flag 161
-            ' even when it is False. mstrHCODE is always set from the trimmed item number with
+            ' even when it is False. mstrHCODE is always set from the trimmed ordering code with
             ' single quotes doubled, the form an SQL string literal needs; for example, AB'C
             ' becomes AB''C.
-            obj発注商品.mudtSYOHN_H(0).mstrHCODE = Me.txt品番.Text.Trim.Replace("'", "''")
+            obj発注商品.mudtSYOHN_H(0).mstrHCODE = Me.txt発注コード.Text.Trim.Replace("'", "''")
             '発注継続フラグ
             If Me.mbln有効(162) = True Then
                 obj発注商品.mbln有効(22) = Me.mbln有効(162)

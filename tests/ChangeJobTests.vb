@@ -20,7 +20,7 @@ Public Class ChangeJobTests
             FncExec("INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, BUMON, CLASS, MAKER, SIIRE, UKIN, UKINS, DKIN, DKINS, IDKIN, ZKOSU, TAXNO, TAXNO2, TAXNO_D, SETDATE, TANTO, PGMID) " &
                     "VALUES (1, " & intT & ", " & lngJAN & ", '変更前', 2, 1, 1, 1, 100, 110, 60, 66, 123, 5, 1, 1, 1, 20240401, 1, 'SEED')")
         Next
-        FncExec("INSERT INTO SYOHN_H (KAISYA, TENPO, CD, HKUBN, HATEN, HALOT, TZAIKO, PGMID) VALUES (1, 1, " & lngJAN & ", 1, 5, 12, 24, 'SEED')")
+        FncExec("INSERT INTO SYOHN_H (KAISYA, TENPO, CD, HKUBN, HATEN, HALOT, TZAIKO, HCODE, PGMID) VALUES (1, 1, " & lngJAN & ", 1, 5, 12, 24, 'H''01', 'SEED')")
         FncExec("INSERT INTO EOSCD (KAISYA, TENPO, SIIRE, EOSCD, JAN, PGMID) VALUES (1, 1, 1, " & (100000 + lngJAN Mod 1000) & ", " & lngJAN & ", 'SEED')")
         FncExec("INSERT INTO SYCATA (KAISYA, JAN, NM1, PGMID) VALUES (1, " & lngJAN & ", 'CAT-" & (lngJAN Mod 100) & "', 'SEED')")
         FncExec("INSERT INTO BSYOHN (KAISYA, TENPO, CD, NM, PGMID) VALUES (1, 1, " & lngJAN & ", '変更前', 'SEED')")
@@ -91,6 +91,7 @@ Public Class ChangeJobTests
             Assert.Equal({220D, 200D, 70D, 123D}, {"UKINS", "UKIN", "DKIN", "IDKIN"}.Select(Function(c) CDec(dtb.Rows(0)(c))))
             '発注・仕入単品コード・セットの構成はこのプログラムが書き直し、履歴・送信・最終仕入は１件ずつ
             Assert.Equal(5, CInt(FncScalar("SELECT HATEN FROM SYOHN_H WHERE PGMID = 'H1210NE' AND CD = " & lngJAN)))
+            Assert.Equal("H'01", CStr(FncScalar("SELECT HCODE FROM SYOHN_H WHERE TENPO = 1 AND CD = " & lngJAN)))
             Assert.Equal(1L, FncCount("EOSCD", "PGMID = 'H1210NE' AND EOSCD = 100014 AND JAN = " & lngJAN))
             Assert.Equal(2L, FncCount("SETMF", "PGMID = 'H1210NE' AND CD = " & lngJAN))
             Assert.Equal(2, CInt(FncScalar("SELECT PRMODE FROM SYOHNPR WHERE CD = " & lngJAN)))
