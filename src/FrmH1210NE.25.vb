@@ -78,7 +78,7 @@ Partial Public Class FrmH1210NE
             .lbl担当者名.Text = fncGetTantoName(glngIni担当者)
             .txtレポート.Text = Format(CDec(Val(mudt項目Data(28).mstrNewSet)), "#0")
             .txt仕入先1.Text = Format(CInt(Val(mudt項目Data(29).mstrNewSet)), "#####0")
-            .txt仕入先名1.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(30).mstrNewSet))))
+            .txt仕入先名1.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(29).mstrNewSet))))
             ' CLng allows codes of up to 14 digits, which is more than Int32 can hold.
             .txt仕入単品CD1.Text = Format(CLng(Val(mudt項目Data(31).mstrNewSet)), "#############0")
             .txt税込売単価1_0.Text = Format(CDec(Val(mudt項目Data(32).mstrNewSet)), "#,##0")
@@ -90,14 +90,14 @@ Partial Public Class FrmH1210NE
             .txt税込特原価_0.Text = Format(CDec(Val(mudt項目Data(38).mstrNewSet)), "#,##0.00")
             .txt税抜特原価_0.Text = Format(CDec(Val(mudt項目Data(39).mstrNewSet)), "#,##0.00")
             .txt仕入先2.Text = Format(CInt(Val(mudt項目Data(40).mstrNewSet)), "#####0")
-            .txt仕入先名2.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(41).mstrNewSet))))
+            .txt仕入先名2.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(40).mstrNewSet))))
             .txt仕入単品CD2.Text = Format(CLng(Val(mudt項目Data(42).mstrNewSet)), "#############0")
             .txt税込売単価2_0.Text = Format(CDec(Val(mudt項目Data(43).mstrNewSet)), "#,##0")
             .txt税抜売単価2_0.Text = Format(CDec(Val(mudt項目Data(44).mstrNewSet)), "#,##0")
             .txt税込原単価2_0.Text = Format(CDec(Val(mudt項目Data(45).mstrNewSet)), "#,##0.00")
             .txt税抜原単価2_0.Text = Format(CDec(Val(mudt項目Data(46).mstrNewSet)), "#,##0.00")
             .txt仕入先3.Text = Format(CInt(Val(mudt項目Data(47).mstrNewSet)), "#####0")
-            .txt仕入先名3.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(48).mstrNewSet))))
+            .txt仕入先名3.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(47).mstrNewSet))))
             .txt仕入単品CD3.Text = Format(CLng(Val(mudt項目Data(49).mstrNewSet)), "#############0")
             .txt税込売単価3_0.Text = Format(CDec(Val(mudt項目Data(50).mstrNewSet)), "#,##0")
             .txt税抜売単価3_0.Text = Format(CDec(Val(mudt項目Data(51).mstrNewSet)), "#,##0")
@@ -200,15 +200,15 @@ Partial Public Class FrmH1210NE
             ' The price tab repeats the three suppliers from the same preset items as the supplier
             ' tab.
             .txt仕入先1_0.Text = Format(CInt(Val(mudt項目Data(29).mstrNewSet)), "#####0")
-            .txt仕入先名1_0.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(30).mstrNewSet))))
+            .txt仕入先名1_0.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(29).mstrNewSet))))
             .txt仕入単品CD1_0.Text = Format(CLng(Val(mudt項目Data(31).mstrNewSet)), "#############0")
 
             .txt仕入先2_0.Text = Format(CInt(Val(mudt項目Data(40).mstrNewSet)), "#####0")
-            .txt仕入先名2_0.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(41).mstrNewSet))))
+            .txt仕入先名2_0.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(40).mstrNewSet))))
             .txt仕入単品CD2_0.Text = Format(CLng(Val(mudt項目Data(42).mstrNewSet)), "#############0")
 
             .txt仕入先3_0.Text = Format(CInt(Val(mudt項目Data(47).mstrNewSet)), "#####0")
-            .txt仕入先名3_0.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(48).mstrNewSet))))
+            .txt仕入先名3_0.Text = Trim(fncGetSiireName(CInt(Val(mudt項目Data(47).mstrNewSet))))
             .txt仕入単品CD3_0.Text = Format(CLng(Val(mudt項目Data(49).mstrNewSet)), "#############0")
 
             ' Every tax-rate label starts at "0%" for a new product.
