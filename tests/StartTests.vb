@@ -12,7 +12,8 @@ Public Class StartTests
 
     Private Sub SubStart()
         Dim strIni As String = Path.Combine(mstrPATH, "INI", "初期設定.xml")
-        File.WriteAllText(strIni, File.ReadAllText(strIni).Replace("<Xml担当者>1<", "<Xml担当者>2<"))
+        Dim strSaved As String = File.ReadAllText(strIni)
+        File.WriteAllText(strIni, strSaved.Replace("<Xml担当者>1<", "<Xml担当者>2<"))
         Dim frm As FrmH1210NE = FncStart()
         Try
             '見出し：初期設定の店舗・担当者
@@ -35,6 +36,7 @@ Public Class StartTests
             Assert.Contains("<Xml担当者>2<", File.ReadAllText(strIni))
         Finally
             SubEnd(frm)
+            File.WriteAllText(strIni, strSaved)
         End Try
     End Sub
 
