@@ -72,15 +72,6 @@ Namespace clsSYRITU
         Public Property Ritu As Decimal         '掛率
         Public Property Ukins As Decimal        '売単価（税込）
         Public Property Ukin As Decimal         '売単価（税抜）
-        Public Property YMD As String           '登録日
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal strYMD As String, ByVal decRITU As Decimal)
-            YMD = strYMD
-            Ritu = decRITU
-        End Sub
 
     End Class
 

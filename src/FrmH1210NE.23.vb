@@ -351,9 +351,9 @@ Partial Public Class FrmH1210NE
             txt部門名売価.Text = lbl部門名.Text
             ' 修正 20230321 粗利率取得先を変更 ----------------------start----------------------
             Dim dt As DataTable = gobjSyritu.fncLoadFor(gintIni会社, .mlngCD)
-            ' Each margin row becomes a SYRITU of date text and rate. Field(Of Decimal) needs a
-            ' non-null RITU, while a null YMD becomes Nothing.
-            Dim rowListQuery As IEnumerable(Of SYRITU) = dt.AsEnumerable().Select(Function(row, index) New SYRITU(row.Field(Of String)(SYRITU.col_YMD), row.Field(Of Decimal)(SYRITU.col_RITU)))
+            ' Each margin row becomes a whole grid row (line, rank, name, rate, prices), as for a
+            ' new product.
+            Dim rowListQuery As IEnumerable(Of SYRITU) = dt.AsEnumerable().Select(Function(row, index) fncRowToSyritu(row, index))
             ' ToList fixes the rows once, so the grid binds to a list rather than a query that
             ' runs again.
             Mrs売価.DataSource = rowListQuery.ToList()
