@@ -327,6 +327,14 @@ Namespace GrapeCity.Win.MultiRow
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         End Function
 
+        ' Mono's DataGridView binds again when its handle is made (its tab is first shown) and starts
+        ' at the first cell; a cell made current before that stays current.
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            Dim ptNow As Point = CurrentCellAddress
+            MyBase.OnHandleCreated(e)
+            If ptNow.X >= 0 AndAlso ptNow.Y >= 0 AndAlso ptNow.Y < MyBase.Rows.Count AndAlso ptNow <> CurrentCellAddress Then MyBase.CurrentCell = MyBase.Rows(ptNow.Y).Cells(ptNow.X)
+        End Sub
+
         ' Leaving the grid validates the current cell; coming back enters it again.
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)
             FncLeaveCell(False)
