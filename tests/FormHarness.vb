@@ -101,4 +101,48 @@ Public Module FormHarness
         SubKey(frm, Keys.Enter)
     End Sub
 
+    '■ 変更：F7 → 店舗 1 → 商品
+    Public Function FncChange(ByVal lngJAN As Long) As FrmH1210NE
+        Dim frm As FrmH1210NE = FncStart()
+        SubKey(frm, Keys.F7)
+        SubInput(frm, "txt店舗", "1")
+        SubInput(frm, "txt商品", lngJAN.ToString())
+        Return frm
+    End Function
+
+    '■ 項目にウィンドウメッセージを渡す
+    Private Sub SubWndProc(ByVal ctl As Control, ByVal intMsg As Integer, ByVal intW As Integer, ByVal intL As Integer)
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {Message.Create(ctl.Handle, intMsg, New IntPtr(intW), New IntPtr(intL))})
+    End Sub
+
+    '■ キーを Mono のメッセージと同じ順に渡す（グリッドは前処理でキーを扱う）：PreviewKeyDown・
+    '  ProcessCmdKey・ProcessDialogKey、扱われなければ項目の WndProc（画面の KeyPreview → 項目）
+    Public Sub SubKeyMsg(ByVal frm As Form, ByVal key As Keys)
+        Dim ctl As Control = frm.ActiveControl
+        Dim m As Message = Message.Create(ctl.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+        If ctl.PreProcessControlMessage(m) <> PreProcessControlState.MessageProcessed Then SubWndProc(ctl, &H100, key, 0)
+        SubPump()
+        If Not ctl.IsDisposed Then SubWndProc(ctl, &H101, key, 0)
+        SubPump()
+    End Sub
+
+    '■ グリッドのセルをマウスで押して離す
+    Public Sub SubCellClick(ByVal frm As Form, ByVal grd As DataGridView, ByVal intRow As Integer, ByVal strCol As String)
+        If Form.ActiveForm IsNot frm Then SubActivate(frm)
+        Dim rct As Drawing.Rectangle = grd.GetCellDisplayRectangle(grd.Columns(strCol).Index, intRow, False)
+        Dim intPos As Integer = (rct.Y + rct.Height \ 2) << 16 Or (rct.X + rct.Width \ 2)
+        SubWndProc(grd, &H201, 1, intPos)
+        SubPump()
+        SubWndProc(grd, &H202, 0, intPos)
+        SubPump()
+    End Sub
+
+    '■ グリッドに打ち込む：（セルを押して）打ち始め、文字を入れて Enter
+    Public Sub SubCellInput(ByVal frm As Form, ByVal grd As DataGridView, ByVal strText As String, Optional ByVal intRow As Integer = -1, Optional ByVal strCol As String = "")
+        If intRow >= 0 Then SubCellClick(frm, grd, intRow, strCol)
+        grd.BeginEdit(True)
+        grd.EditingControl.Text = strText
+        SubKeyMsg(frm, Keys.Enter)
+    End Sub
+
 End Module
