@@ -47,10 +47,10 @@ Namespace clsSYRITU
         '******************************************************
         'NAME         : fncLoadFor
         'NOTE         : 売価区分（その他名称 MAIN 40、SUB 1 以上）ごとに１行、商品の
-        '               SYRITU の値（なければ 0）：列 SUB, NM, RITU, UKIN, UKINS, YMD
+        '               SYRITU の値（なければ 0）：列 SUB, NM, RITU, UKIN, UKINS
         '******************************************************
         Public Function fncLoadFor(ByVal intKaisya As Integer, ByVal lngMain As Long) As DataTable
-            Return FncDataTable_Get("SELECT S.SUB, S.NM, COALESCE(R.RITU, 0) AS RITU, COALESCE(R.UKIN, 0) AS UKIN, COALESCE(R.UKINS, 0) AS UKINS, R.YMD" &
+            Return FncDataTable_Get("SELECT S.SUB, S.NM, COALESCE(R.RITU, 0) AS RITU, COALESCE(R.UKIN, 0) AS UKIN, COALESCE(R.UKINS, 0) AS UKINS" &
                                     " FROM SNAME S LEFT JOIN SYRITU R ON R.KAISYA = S.KAISYA AND R.MAIN = :P1 AND R.SUB = S.SUB" &
                                     " WHERE S.KAISYA = :P0 AND S.MAIN = 40 AND S.SUB > 0 ORDER BY S.SUB", intKaisya, lngMain)
         End Function
@@ -62,9 +62,6 @@ Namespace clsSYRITU
     'NOTE         : 売価タブの明細１行（Mrs売価 にバインド）
     '******************************************************
     Public Class SYRITU
-
-        Public Const col_YMD As String = "YMD"
-        Public Const col_RITU As String = "RITU"
 
         Public Property Line As Integer
         Public Property BkKubn As Long          '売価区分

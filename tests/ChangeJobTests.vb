@@ -44,15 +44,6 @@ Public Class ChangeJobTests
         Return File.ReadAllLines(strFile).Where(Function(s) s.Contains(Format(lngJAN, "00000000000000")) And s.Contains("変更登録")).ToArray()
     End Function
 
-    '■ F7 → 店舗 1 → 商品
-    Private Shared Function FncLoad(ByVal lngJAN As Long) As FrmH1210NE
-        Dim frm As FrmH1210NE = FncStart()
-        SubKey(frm, Keys.F7)
-        SubInput(frm, "txt店舗", "1")
-        SubInput(frm, "txt商品", lngJAN.ToString())
-        Return frm
-    End Function
-
     <Fact>
     Public Sub Change_LoadsTheProduct_F12WritesNameAndPrice()
         SubInProgram(Me, AddressOf SubChange)
@@ -63,7 +54,7 @@ Public Class ChangeJobTests
         SubSeed(lngJAN, 1)
         FncExec("UPDATE SYOHN SET SETKUB = 1 WHERE CD = " & lngJAN)
         SubSeed_Set(lngJAN, 4900000000023)
-        Dim frm As FrmH1210NE = FncLoad(lngJAN)
+        Dim frm As FrmH1210NE = FncChange(lngJAN)
         Try
             'どのタブもＤＢから：商品と名称・発注・セットの構成・仕入単品コード・カタログ番号
             Assert.Equal("変更前", FncTxt(frm, "txt商品名").Text)
@@ -116,7 +107,7 @@ Public Class ChangeJobTests
         SubSeed(lngJAN, 1, 2)
         FncExec("UPDATE SYOHN SET ZKOSU = 7 WHERE TENPO = 2 AND CD = " & lngJAN)
         FncExec("DELETE FROM SYOHN WHERE TENPO = 3 AND CD = " & lngJAN)
-        Dim frm As FrmH1210NE = FncLoad(lngJAN)
+        Dim frm As FrmH1210NE = FncChange(lngJAN)
         Try
             Dim intLog As Integer = FncLog(lngJAN).Length
             'F10 ｺﾋﾟ店舗：店舗 2 と 3 に印を付ける
@@ -154,7 +145,7 @@ Public Class ChangeJobTests
         Const lngSet As Long = 4910100000045
         SubSeed(lngJAN, 1)
         SubSeed_Set(lngSet, lngJAN)
-        Dim frm As FrmH1210NE = FncLoad(lngJAN)
+        Dim frm As FrmH1210NE = FncChange(lngJAN)
         Try
             SubInput(frm, "txt削除日", "20250131")
             SubKey(frm, Keys.F12)
@@ -177,7 +168,7 @@ Public Class ChangeJobTests
         Const lngJAN As Long = 4910100000052
         SubSeed(lngJAN, 1)
         FncExec("DELETE FROM SYOHN WHERE CD = 4910100000069")
-        Dim frm As FrmH1210NE = FncLoad(4910100000069)
+        Dim frm As FrmH1210NE = FncChange(4910100000069)
         Try
             '変更で登録されていないコード：メッセージ 110/86、コードは消える
             Assert.Equal("商品コード 4910100000069 は登録されていません。", mlstMsg.Single())

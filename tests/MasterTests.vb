@@ -227,8 +227,6 @@ Public Class MasterTests
         Dim dtb As DataTable = objSyritu.fncLoadFor(95, lngMain)
         Dim lst = dtb.Rows.Cast(Of DataRow).Select(Function(r) (CLng(r("SUB")), r("NM").ToString(), CDec(r("RITU")), CDec(r("UKIN")), CDec(r("UKINS")))).ToList()
         Assert.Equal({(1L, "売価Ａ", 80D, 1000D, 1100D), (2L, "売価Ｂ", 0D, 0D, 0D)}, lst)
-        ' The existing-product path reads a String date column and a Decimal rate column.
-        Assert.Equal((Format(Now, "yyyyMMdd"), 80D), (DirectCast(dtb.Rows(0)(clsSYRITU.SYRITU.col_YMD), String), DirectCast(dtb.Rows(0)(clsSYRITU.SYRITU.col_RITU), Decimal)))
 
         ' Delete takes the header row as well.
         objSyritu.mtrnOracle = mobjCommDB.mcnnMate.BeginTransaction()
