@@ -459,6 +459,9 @@ Partial Public Class FrmH1210NE
                 txt商品.Focus()
 
                 ' The product is loaded the same way as when the user leaves the product field.
+                ' sub処理区分画面設定 leaves the leave check cancelled, and before a load the tab
+                ' control is disabled, so the focus moves above run no check that would clear it.
+                mblnChk_Cancel = False
                 Subtxt商品_Lost()
 
             End If
