@@ -12,13 +12,14 @@ Partial Public Class FrmH1210NE
         ' still not numeric makes CLng, CInt or CDec throw here, before any process starts.
         args.Add(CLng(fncAnyTrim(txt商品.Text)))
         args.Add(CInt(fncAnyTrim(txt部門.Text)))
-        args.Add(CInt(fncAnyTrim(txt仕入先1.Text)))
+        ' Supplier 1 comes from the panel gintMultiTax shows, like the prices below.
+        args.Add(CInt(fncAnyTrim(If(gintMultiTax = 1, txt仕入先1, txt仕入先1_0).Text)))
         args.Add(CInt(fncAnyTrim(txtメーカー.Text)))
         ' Text values are wrapped in double quotes so that a name containing spaces stays one
         ' argument.
         args.Add(String.Format("""{0}""", txt商品名.Text))
         args.Add(String.Format("""{0}""", lbl部門名.Text))
-        args.Add(String.Format("""{0}""", txt仕入先名1.Text))
+        args.Add(String.Format("""{0}""", If(gintMultiTax = 1, txt仕入先名1, txt仕入先名1_0).Text))
         args.Add(String.Format("""{0}""", txtメーカー名.Text))
         args.Add(CDec(fncAnyTrim(txt定価.Text)))
 
