@@ -25,7 +25,7 @@ Namespace FrmSYOHN_Out
         Public mintInMaster, mintInMode As Integer     '呼出し元の項目・処理区分
 
         Private ReadOnly mstrTable, mstrFrom, mstrOrder As String
-        Private txtFile As New TextBox With {.Width = 440}
+        Private txtFile As New TextBox With {.Width = 380}
         Private WithEvents btnOut As New Button With {.Text = "出力"}
 
         '■ strFrom：表（別名 X）。strOrder：X.TENPO, X.CD の後の並び
