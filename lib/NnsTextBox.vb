@@ -202,6 +202,13 @@ Namespace NnsTextBox
             MyBase.OnLostFocus(e)
         End Sub
 
+        'Mono は、離れる処理が入力を元の項目に戻した時、まだフォーカスを受けていない次の項目にも
+        'フォーカス喪失を送る。Windows と同じに、受けていない項目では何もしない
+        Protected Overrides Sub WndProc(ByRef m As Message)
+            If m.Msg = &H8 AndAlso Not Focused Then Exit Sub
+            MyBase.WndProc(m)
+        End Sub
+
         Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
             If e.Handled OrElse Char.IsControl(e.KeyChar) OrElse Me.ReadOnly OrElse NnsMode = USE_MODE.制限なし Then Exit Sub
