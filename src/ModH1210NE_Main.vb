@@ -190,7 +190,11 @@ Module ModH1210NE_Main
     'NOTE         : 商品マスター メンテナンス 起動
     '******************************************************
     Public Sub Main()
-        Application.Run(New FrmH1210NE())
+        Dim frm As New FrmH1210NE()
+        ' Mono draws no label line that does not fit whole: the mode caption (ＭＳ ゴシック 24pt, set in
+        ' IPAGothic by fonts.conf) needs 33 pixels, one more than the label's 32.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then frm.lbl処理区分.Height += 1
+        Application.Run(frm)
     End Sub
 
 End Module
