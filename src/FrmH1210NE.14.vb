@@ -1181,8 +1181,8 @@ Partial Public Class FrmH1210NE
                         txt税抜特原価_0.TabStop = CBool(.mintTabStop)
                         txt税抜特原価_0.Tag = .mintTag
 
-                    ' For supplier 2 the plain box takes the raw index. The _0 copy is placed F検索
-                    ' positions after it. This differs from the fixed +40 used for supplier 1.
+                    ' For suppliers 2 and 3 both copies take the raw index (they lie on other tabs), as
+                    ' the _0 copy of supplier 1 does, so the _0 panel is entered row by row.
                     Case 40
                         '仕入先２
                         txt仕入先2.TabIndex = .mintIndex
@@ -1190,9 +1190,7 @@ Partial Public Class FrmH1210NE
                         txt仕入先2.Tag = .mintTag
                         gobjSyohn.mbln有効(41) = True
                         mbln有効(intCtlIndex) = True
-                        ' F検索 is the offset between the two copies here. Item 42 uses the same
-                        ' offset. Items 41 and 47 to 49 use a literal 6 instead.
-                        txt仕入先2_0.TabIndex = .mintIndex + F検索
+                        txt仕入先2_0.TabIndex = .mintIndex
                         txt仕入先2_0.TabStop = CBool(.mintTabStop)
                         txt仕入先2_0.Tag = .mintTag
 
@@ -1204,9 +1202,7 @@ Partial Public Class FrmH1210NE
                         txt仕入先名2.TabStop = CBool(.mintTabStop)
                         txt仕入先名2.Tag = .mintTag
                         mbln有効(intCtlIndex) = True
-                        ' The _0 copy of the supplier name is placed 6 tab positions after the
-                        ' plain box. For example, an index of 20 gives the _0 box 26.
-                        txt仕入先名2_0.TabIndex = .mintIndex + 6
+                        txt仕入先名2_0.TabIndex = .mintIndex
                         txt仕入先名2_0.TabStop = CBool(.mintTabStop)
                         txt仕入先名2_0.Tag = .mintTag
                         If .mintIndex > mintLastFieldOfMain Then
@@ -1222,7 +1218,7 @@ Partial Public Class FrmH1210NE
                         txt仕入単品CD2.Tag = .mintTag
                         gobjEoscd.mbln有効(5) = True
                         mbln有効(intCtlIndex) = True
-                        txt仕入単品CD2_0.TabIndex = .mintIndex + F検索
+                        txt仕入単品CD2_0.TabIndex = .mintIndex
                         txt仕入単品CD2_0.TabStop = CBool(.mintTabStop)
                         txt仕入単品CD2_0.Tag = .mintTag
 
@@ -1379,8 +1375,7 @@ Partial Public Class FrmH1210NE
                             mintLastFieldOfMain = .mintIndex
                         End If
 
-                    ' Supplier 3 uses the literal +6 offset for all three of its _0 copies. Each
-                    ' of the three updates mintLastFieldOfMain.
+                    ' Each of the three supplier 3 items updates mintLastFieldOfMain.
                     Case 47
                         '仕入先３
                         txt仕入先3.TabIndex = .mintIndex
@@ -1388,7 +1383,7 @@ Partial Public Class FrmH1210NE
                         txt仕入先3.Tag = .mintTag
                         gobjSyohn.mbln有効(46) = True
                         mbln有効(intCtlIndex) = True
-                        txt仕入先3_0.TabIndex = .mintIndex + 6
+                        txt仕入先3_0.TabIndex = .mintIndex
                         txt仕入先3_0.TabStop = CBool(.mintTabStop)
                         txt仕入先3_0.Tag = .mintTag
                         If .mintIndex > mintLastFieldOfMain Then
@@ -1401,7 +1396,7 @@ Partial Public Class FrmH1210NE
                         txt仕入先名3.TabStop = CBool(.mintTabStop)
                         txt仕入先名3.Tag = .mintTag
                         mbln有効(intCtlIndex) = True
-                        txt仕入先名3_0.TabIndex = .mintIndex + 6
+                        txt仕入先名3_0.TabIndex = .mintIndex
                         txt仕入先名3_0.TabStop = CBool(.mintTabStop)
                         txt仕入先名3_0.Tag = .mintTag
                         If .mintIndex > mintLastFieldOfMain Then
@@ -1415,7 +1410,7 @@ Partial Public Class FrmH1210NE
                         txt仕入単品CD3.Tag = .mintTag
                         gobjEoscd.mbln有効(5) = True
                         mbln有効(intCtlIndex) = True
-                        txt仕入単品CD3_0.TabIndex = .mintIndex + 6
+                        txt仕入単品CD3_0.TabIndex = .mintIndex
                         txt仕入単品CD3_0.TabStop = CBool(.mintTabStop)
                         txt仕入単品CD3_0.Tag = .mintTag
                         If .mintIndex > mintLastFieldOfMain Then
