@@ -61,6 +61,15 @@ Friend Module modDialog
         frm.Controls.Add(pnl)
         frm.AcceptButton = btnOK
         frm.CancelButton = btnCancel
+        ' 閉じたら呼んだ画面の項目にフォーカスを戻す（Windows は戻すが、Mono は戻さない）
+        Dim ctlBack As Control = Nothing
+        AddHandler frm.VisibleChanged, Sub()
+                                           If frm.Visible Then
+                                               ctlBack = If(Form.ActiveForm Is Nothing OrElse Form.ActiveForm Is frm, Nothing, Form.ActiveForm.ActiveControl)
+                                           ElseIf ctlBack IsNot Nothing AndAlso Not ctlBack.IsDisposed Then
+                                               ctlBack.Focus()
+                                           End If
+                                       End Sub
         Dim grd As DataGridView = TryCast(ctlList, DataGridView)
         If grd Is Nothing Then Return
         grd.ReadOnly = True
