@@ -33,10 +33,6 @@ Public Class ChangeJobTests
                 "(1, 1, " & lngSet & ", 1, " & lngJAN & ", 2, 66, 110, 60, 100, 'SEED'), (1, 1, " & lngSet & ", 2, 4900000000016, 1, 66, 110, 60, 100, 'SEED')")
     End Sub
 
-    Private Shared Function FncCount(ByVal strTable As String, ByVal strWhere As String) As Long
-        Return CLng(FncScalar("SELECT COUNT(*) FROM " & strTable & " WHERE " & strWhere))
-    End Function
-
     '■ ログの「変更登録」の行（商品 lngJAN）
     Private Shared Function FncLog(ByVal lngJAN As Long) As String()
         Dim strFile As String = Path.Combine(mstrPATH, "LOG", "H1210NE.log")

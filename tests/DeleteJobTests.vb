@@ -41,10 +41,6 @@ Public Class DeleteJobTests
                End Function
     End Function
 
-    Private Shared Function FncCount(ByVal strTable As String, ByVal strWhere As String) As Long
-        Return CLng(FncScalar("SELECT COUNT(*) FROM " & strTable & " WHERE " & strWhere))
-    End Function
-
     <Fact>
     Public Sub Delete_F8WithThePassword_ASetComponent_F12DeletesItAndLowersTheSet()
         SubInProgram(Me, AddressOf SubDelete)

@@ -38,12 +38,7 @@ Public Class DialogTests
     End Sub
 
     Private Function FncCtls(Of T As Control)(ByVal ctl As Control) As List(Of T)
-        Dim lst As New List(Of T)
-        For Each c As Control In ctl.Controls
-            If TypeOf c Is T Then lst.Add(DirectCast(c, T))
-            lst.AddRange(FncCtls(Of T)(c))
-        Next
-        Return lst
+        Return FncAll(ctl).OfType(Of T).ToList()
     End Function
 
     Private Function FncGrid(ByVal frm As Form) As DataGridView

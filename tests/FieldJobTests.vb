@@ -34,10 +34,6 @@ Public Class FieldJobTests
         Return frm.Controls.Find(strName, True)(0).Text
     End Function
 
-    Private Shared Function FncAll(ByVal ctl As Control) As IEnumerable(Of Control)
-        Return ctl.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(FncAll(c)))
-    End Function
-
     '■ マスタ検索・商品検索：値 strPick の行を選んでＯＫ（パスワード画面には strPick を入れる）
     Private Shared Function FncPick(ByVal f As Form, ByVal strPick As String) As Boolean
         Dim grd As DataGridView = FncAll(f).OfType(Of DataGridView).FirstOrDefault()

@@ -88,7 +88,16 @@ Public Module FormHarness
 
     '■ 画面の項目（名前で）
     Public Function FncTxt(ByVal frm As Form, ByVal strName As String) As TextBox
-        Return DirectCast(frm.Controls.Find(strName, True)(0), TextBox)
+        Return FncCtl(Of TextBox)(frm, strName)
+    End Function
+
+    Public Function FncCtl(Of T As Control)(ByVal frm As Form, ByVal strName As String) As T
+        Return DirectCast(frm.Controls.Find(strName, True)(0), T)
+    End Function
+
+    '■ 画面（ダイアログ）の全部の部品
+    Public Function FncAll(ByVal ctl As Control) As IEnumerable(Of Control)
+        Return ctl.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(FncAll(c)))
     End Function
 
     '■ 項目に入って値を入れ、Enter で次へ

@@ -36,10 +36,6 @@ Public Class GridJobTests
         FncExec("INSERT INTO SYCATA (KAISYA, JAN, NM1, PGMID) VALUES (1, " & mlngRank & ", 'P-12', 'SEED')")
     End Sub
 
-    Private Shared Function FncCtl(Of T As Control)(ByVal frm As Form, ByVal strName As String) As T
-        Return DirectCast(frm.Controls.Find(strName, True)(0), T)
-    End Function
-
     '■ タブを押して、そのグリッド
     Private Shared Function FncTab(ByVal frm As Form, ByVal strTab As String, ByVal strGrid As String) As GcMultiRow
         FncCtl(Of TabControl)(frm, "Tab商品").SelectedTab = FncCtl(Of TabPage)(frm, strTab)
@@ -86,7 +82,7 @@ Public Class GridJobTests
 
             'Home で商品検索：選んだ商品が入る
             mactDialog = Function(dlg)
-                             Dim lst As List(Of Control) = FncAll(dlg)
+                             Dim lst As List(Of Control) = FncAll(dlg).ToList()
                              lst.OfType(Of TextBox)()(1).Text = mlngB.ToString()
                              lst.OfType(Of Button)().Single(Function(b) b.Text = "検索").PerformClick()
                              lst.OfType(Of DataGridView)().Single().CurrentCell = lst.OfType(Of DataGridView)().Single().Rows(0).Cells(0)
@@ -224,9 +220,5 @@ Public Class GridJobTests
             SubEnd(frm)
         End Try
     End Sub
-
-    Private Shared Function FncAll(ByVal ctl As Control) As List(Of Control)
-        Return ctl.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(FncAll(c))).ToList()
-    End Function
 
 End Class

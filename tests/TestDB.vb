@@ -27,6 +27,11 @@ Public Module TestDB
         Return CInt(FncRun(strSQL, Function(cmd) cmd.ExecuteNonQuery()))
     End Function
 
+    '■ Counts the rows of a table that meet the condition.
+    Public Function FncCount(ByVal strTable As String, ByVal strWhere As String) As Long
+        Return CLng(FncScalar("SELECT COUNT(*) FROM " & strTable & " WHERE " & strWhere))
+    End Function
+
     '■ Reads the rows of one query on the test database.
     Public Function FncTable(ByVal strSQL As String) As DataTable
         Dim dtb As New DataTable()
