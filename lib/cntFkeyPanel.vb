@@ -80,10 +80,10 @@ Namespace cntFkeyPanel
         End Sub
 
         '------------------------------
-        '機能：キー intKey(1〜24) が押された。SHIFT の段の表示中は F1〜F12 が 13〜24 の枠
+        '機能：キー intKey(1〜24) が押された。SHIFT を押している時は F1〜F12 が 13〜24 の枠
         '------------------------------
         Public Sub cntFkey_Down_Chk(ByVal intKey As Integer)
-            If intKey <= 12 Then intKey += mintPage
+            If intKey <= 12 AndAlso (ModifierKeys And Keys.Shift) = Keys.Shift Then intKey += 12
             subFkey_Raise(intKey)
         End Sub
 

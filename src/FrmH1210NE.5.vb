@@ -616,7 +616,7 @@ chkEND:
         CntFP.cntsubFP_Disp(5)
     End Sub
 
-    Private Sub CntFP_cntFkey_Mouse(ByVal e As Boolean, ByVal intI As Integer)
+    Private Sub CntFP_cntFkey_Mouse(ByVal e As Boolean, ByVal intI As Integer) Handles CntFP.cntFkey_Mouse
         '> LEAVE時の動作
         Select Case intI
             ' A mouse press on keys 1, 3, 5, 6 or 7 sets the cancel flag and the leave check to

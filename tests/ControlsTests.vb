@@ -213,11 +213,13 @@ Public Class ControlsTests
         '画面の KeyDown の通り：F1, F12(無効), SHIFT 押下で F1(=13), F2(=14 未設定), SHIFT 離して F1
         CntFP.cntFkey_Down_Chk(1)
         CntFP.cntFkey_Down_Chk(12)
+        SubShift(True)
         CntFP.cntsubFP_Disp(2)
         CntFP.cntFkey_Down_Chk(1)
         CntFP.cntFkey_Down_Chk(2)
         Dim lblF1 As Label = CntFP.Controls.OfType(Of Label).First(Function(lbl) lbl.Text.Contains("担当者"))
         CntFP.cntsubFP_Disp(1)
+        SubShift(False)
         CntFP.cntFkey_Down_Chk(1)
         Assert.Equal({1, 13, 1}, mlstKey)
 

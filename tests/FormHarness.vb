@@ -74,16 +74,28 @@ Public Module FormHarness
         GetType(Control).GetMethod(strMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(obj, {e})
     End Sub
 
-    '■ キーを押す：KeyPreview の画面が先、処理されなければ項目へ、そして離す
+    '■ キーを押す：KeyPreview の画面が先、処理されなければ項目へ、そして離す（Shift 付きは Shift も同じに）
     Public Sub SubKey(ByVal frm As Form, ByVal key As Keys)
-        Dim e As New KeyEventArgs(key)
-        If (key And Keys.Shift) <> 0 Then SubCall(frm, "OnKeyDown", New KeyEventArgs(Keys.ShiftKey Or Keys.Shift))
-        SubCall(frm, "OnKeyDown", e)
-        If Not e.Handled AndAlso frm.ActiveControl IsNot Nothing Then SubCall(frm.ActiveControl, "OnKeyDown", e)
+        Dim blnShift As Boolean = (key And Keys.Shift) <> 0
+        If blnShift Then SubShift(True) : SubKeyDown(frm, Keys.ShiftKey Or Keys.Shift)
+        SubKeyDown(frm, key)
         SubPump()
         SubCall(frm, "OnKeyUp", New KeyEventArgs(key And Keys.KeyCode))
-        If (key And Keys.Shift) <> 0 Then SubCall(frm, "OnKeyUp", New KeyEventArgs(Keys.ShiftKey))
+        If blnShift Then SubCall(frm, "OnKeyUp", New KeyEventArgs(Keys.ShiftKey)) : SubShift(False)
         SubPump()
+    End Sub
+
+    Private Sub SubKeyDown(ByVal frm As Form, ByVal key As Keys)
+        Dim e As New KeyEventArgs(key)
+        SubCall(frm, "OnKeyDown", e)
+        If Not e.Handled AndAlso frm.ActiveControl IsNot Nothing Then SubCall(frm.ActiveControl, "OnKeyDown", e)
+    End Sub
+
+    '■ Shift を押す・離す：Mono の X のキーボードが押下中のキーを覚える表（Control.ModifierKeys が読む）
+    Public Sub SubShift(ByVal blnDown As Boolean)
+        Dim objKeyboard As Object = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11").GetField("Keyboard", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim bytState() As Byte = DirectCast(objKeyboard.GetType().GetField("key_state_table", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(objKeyboard), Byte())
+        bytState(Keys.ShiftKey) = If(blnDown, CByte(&H80), CByte(0))
     End Sub
 
     '■ 画面の項目（名前で）

@@ -86,6 +86,29 @@ Public Class SideJobTests
     End Sub
 
     <Fact>
+    Public Sub ShiftF9_FromTheProductCodeAfterASave_OpensTheHistory()
+        SubInProgram(Me, AddressOf SubHistoryFromCode)
+    End Sub
+
+    Private Sub SubHistoryFromCode()
+        SubSeed(4915000000058, "履歴二")
+        Dim frm As FrmH1210NE = FncChange(4915000000058)
+        Try
+            SubKey(frm, Keys.F12)
+            Assert.Same(FncTxt(frm, "txt商品"), frm.ActiveControl)
+            Dim strDialog As String = ""
+            mactDialog = Function(dlg)
+                             strDialog = dlg.GetType().Name
+                             Return False
+                         End Function
+            SubKey(frm, Keys.Shift Or Keys.F9)
+            Assert.Equal("mFrm商品変更履歴", strDialog)
+        Finally
+            SubEnd(frm)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Image_JpgThenBmpThenNonImage_OnLoadAndOnLeaving品番_ClickEnlargesAFoundOne()
         SubInProgram(Me, AddressOf SubImage)
     End Sub
