@@ -184,6 +184,10 @@ Partial Public Class FrmH1210NE
             .txt免税区分.Text = Format(CInt(Val(mudt項目Data(125).mstrNewSet)), "#0")
             .lbl免税区分名.Text = Trim(FncSname_NM_Get(60, CInt(Val(mudt項目Data(125).mstrNewSet))))
             .txt付与ポイント.Text = Format(CInt(Val(mudt項目Data(126).mstrNewSet)), "#0")
+            ' 顧客売価１〜１０（97〜106）と税込（107〜116）
+            For i As Integer = 97 To 116
+                cntTextBox(i).Text = Format(CDec(Val(mudt項目Data(i).mstrNewSet)), "#,##0")
+            Next
 
             .txt商品名売価.Text = .txt商品名.Text
 

@@ -57,7 +57,10 @@ Partial Public Class FrmH1210NE
                         txt商品.Text = Format(.mudtOutSYOHN(0).lngCD, "#############0")
                         Me.Tab商品.Focus()
                         txt商品.Focus()
-                        ' Loads the chosen product as if the user had left the product field.
+                        ' Loads the chosen product as if the user had left the product field. The
+                        ' leave check was cancelled above, and a pick made from the store field runs
+                        ' no check that would clear it.
+                        mblnChk_Cancel = False
                         Subtxt商品_Lost()
                         frmInput = Nothing
 

@@ -194,6 +194,9 @@ Public Class FieldJobTests
             Assert.Equal("1,100", FncTxt(frm, "txt顧客売価1S").Text)
             SubInput(frm, "txt顧客売価2S", "550")
             Assert.Equal("500", FncTxt(frm, "txt顧客売価2").Text)
+            ' 入れなかった顧客売価は 0 のまま F12 で登録される
+            SubKey(frm, Keys.F12)
+            Assert.Equal("1000.00 1100.00 500.00 550.00 0.00 0.00", FncScalar("SELECT CONCAT_WS(' ', HUKIN1, HUKIN1S, HUKIN2, HUKIN2S, HUKIN3, HUKIN10S) FROM SYOHN WHERE KAISYA = 1 AND TENPO = 1 AND CD = 4913000000047"))
         Finally
             SubEnd(frm)
         End Try
@@ -226,6 +229,23 @@ Public Class FieldJobTests
             strPick = "4900000000030"
             SubKey(frm, Keys.F11)
             Assert.Equal(("4900000000030", "天然水　２Ｌ", "変更"), (FncTxt(frm, "txt商品").Text, FncTxt(frm, "txt商品名").Text, frm.lbl処理区分.Text))
+        Finally
+            SubEnd(frm)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Search_F11FromTheStoreAtTheStart_LoadsThePick()
+        SubInProgram(Me, AddressOf SubSearchAtStart)
+    End Sub
+
+    Private Sub SubSearchAtStart()
+        Dim frm As FrmH1210NE = FncStart()
+        Try
+            SubActivate(frm)
+            mactDialog = Function(f) FncPick(f, "4900000000023")
+            SubKey(frm, Keys.F11)
+            Assert.Equal(("4900000000023", "烏龍茶　５００ｍｌ", "変更"), (FncTxt(frm, "txt商品").Text, FncTxt(frm, "txt商品名").Text, frm.lbl処理区分.Text))
         Finally
             SubEnd(frm)
         End Try
