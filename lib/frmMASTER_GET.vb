@@ -78,6 +78,8 @@ Friend Module modDialog
         grd.MultiSelect = False
         grd.SelectionMode = DataGridViewSelectionMode.FullRowSelect
         grd.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
+        ' 行が入ったら列の幅を合わせ直す（Windows は合わせ直すが、Mono は見出しの幅のまま）
+        AddHandler grd.DataBindingComplete, Sub() grd.AutoResizeColumns()
         AddHandler grd.CellDoubleClick, Sub(sender As Object, e As DataGridViewCellEventArgs)
                                             If e.RowIndex >= 0 Then btnOK.PerformClick()
                                         End Sub

@@ -31,7 +31,7 @@ Namespace frmSYOHN_SELECT
         Public mudtOutSYOHN() As SYOHN_OUT = {}
 
         Private txt店舗 As New TextBox With {.Width = 60}
-        Private txt検索 As New TextBox With {.Width = 240}
+        Private txt検索 As New TextBox With {.Width = 200}
         Private WithEvents btn検索 As New Button With {.Text = "検索"}
         Private WithEvents btnOK As New Button With {.Text = "ＯＫ"}
         Private grd商品 As New DataGridView
