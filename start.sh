@@ -5,10 +5,6 @@ cd "$(dirname "$0")"
 export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1 FONTCONFIG_FILE="$PWD/fonts.conf"
 
 db/setup.sh h1210ne
-if [ ! -f src/ModH1210NE_Main.vb ]; then
-  echo "The screen does not build yet: src/ joins the build with ModH1210NE_Main (the integration issue)." >&2
-  exit 1
-fi
 dotnet build src/H1210NE.vbproj -nologo -v q -clp:ErrorsOnly
 cd src/bin/Debug/net48
 exec mono H1210NE.exe "$@"

@@ -1,6 +1,6 @@
 '******************************************************
 'Stand-in for the label printing program FrmTagPrint.exe, which is not rebuilt here.
-'H1210NE's subLabelPrint starts it with 33 arguments. Instead of printing, it writes the
+'H1210NE's subLabelPrint starts it with 32 arguments. Instead of printing, it writes the
 'arguments it received as one line (separated by tabs) to FrmTagPrint.txt beside itself,
 'replacing what was there, and exits.
 '******************************************************

@@ -11,17 +11,8 @@ Imports Npgsql
 Namespace Oracle.DataAccess.Client
 
     Public Class OracleConnection
-        Implements IDisposable
-
         Friend mcnnPg As New NpgsqlConnection()
         Friend mtrnOpen As OracleTransaction
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal strConnectionString As String)
-            ConnectionString = strConnectionString
-        End Sub
 
         Public Property ConnectionString As String
             Get
@@ -51,20 +42,9 @@ Namespace Oracle.DataAccess.Client
             mtrnOpen = New OracleTransaction(Me, mcnnPg.BeginTransaction())
             Return mtrnOpen
         End Function
-
-        Public Function CreateCommand() As OracleCommand
-            Return New OracleCommand() With {.Connection = Me}
-        End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
-            mcnnPg.Dispose()
-        End Sub
     End Class
 
     Public Class OracleTransaction
-        Implements IDisposable
-
         Friend mtrnPg As NpgsqlTransaction
         Private mcnn As OracleConnection
 
@@ -72,12 +52,6 @@ Namespace Oracle.DataAccess.Client
             mcnn = cnn
             mtrnPg = trn
         End Sub
-
-        Public ReadOnly Property Connection As OracleConnection
-            Get
-                Return mcnn
-            End Get
-        End Property
 
         Public Sub Commit()
             mtrnPg.Commit()
@@ -92,19 +66,11 @@ Namespace Oracle.DataAccess.Client
         Private Sub SubEnd()
             If mcnn IsNot Nothing AndAlso mcnn.mtrnOpen Is Me Then mcnn.mtrnOpen = Nothing
         End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            mtrnPg.Dispose()
-            SubEnd()
-        End Sub
     End Class
 
     Public Class OracleParameter
         Public Property ParameterName As String
         Public Property Value As Object
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal strName As String, ByVal objValue As Object)
             ParameterName = strName
@@ -129,9 +95,6 @@ Namespace Oracle.DataAccess.Client
         Public Property Connection As OracleConnection
         Public Property Transaction As OracleTransaction
         Public ReadOnly Property Parameters As New OracleParameterCollection()
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(ByVal strSQL As String, ByVal cnn As OracleConnection)
             CommandText = strSQL
@@ -205,18 +168,6 @@ Namespace Oracle.DataAccess.Client
             mtbl = tbl
         End Sub
 
-        Public ReadOnly Property HasRows As Boolean
-            Get
-                Return mtbl.Rows.Count > 0
-            End Get
-        End Property
-
-        Public ReadOnly Property FieldCount As Integer
-            Get
-                Return mtbl.Columns.Count
-            End Get
-        End Property
-
         Public Function Read() As Boolean
             mintRow += 1
             Return mintRow < mtbl.Rows.Count
@@ -228,23 +179,6 @@ Namespace Oracle.DataAccess.Client
             End Get
         End Property
 
-        Default Public ReadOnly Property Item(ByVal intIndex As Integer) As Object
-            Get
-                Return mtbl.Rows(mintRow)(intIndex)
-            End Get
-        End Property
-
-        Public Function GetName(ByVal intIndex As Integer) As String
-            Return mtbl.Columns(intIndex).ColumnName
-        End Function
-
-        Public Function IsDBNull(ByVal intIndex As Integer) As Boolean
-            Return mtbl.Rows(mintRow).IsNull(intIndex)
-        End Function
-
-        Public Sub Close()
-        End Sub
-
         Public Sub Dispose() Implements IDisposable.Dispose
         End Sub
     End Class
@@ -254,10 +188,6 @@ Namespace Oracle.DataAccess.Client
 
         Public Sub New(ByVal cmd As OracleCommand)
             SelectCommand = cmd
-        End Sub
-
-        Public Sub New(ByVal strSQL As String, ByVal cnn As OracleConnection)
-            SelectCommand = New OracleCommand(strSQL, cnn)
         End Sub
 
         Public Function Fill(ByVal tbl As DataTable) As Integer
