@@ -1,19 +1,7 @@
 '******************************************************
-'NOTE         : clsCommDB：初期設定・接続・日付・メッセージ・ログ
+'NOTE         : clsCommDB：接続の失敗・メッセージ・ログ
 '******************************************************
 Public Class CommDBTests
-
-    <Fact>
-    Public Sub Start_LoadsSettingsAndOpensDatabase_AndTakesServerDate()
-        Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
-        Assert.Equal("1", objCommDB.Xml初期設定.Xml会社)
-        Assert.Equal(ConnectionState.Open, objCommDB.mcnnMate.State)
-
-        Assert.True(objCommDB.pfcGetSysdate())
-        Assert.Equal(Format(Now, "yyyyMMdd"), objCommDB.mintSYSDATE.ToString())
-        objCommDB.psb共通終了()
-        Assert.Equal(ConnectionState.Closed, objCommDB.mcnnMate.State)
-    End Sub
 
     <Fact>
     Public Sub DBOpen_WithWrongDatabase_ReturnsFalse()

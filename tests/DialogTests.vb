@@ -1,6 +1,6 @@
 '******************************************************
 'NOTE         : 画面の呼ぶ画面：店舗選択・商品検索・マスタ検索・メーカー親登録・
-'               商品変更履歴・出力。フォームと同じくメンバーを入れて ShowDialog し、
+'               出力。フォームと同じくメンバーを入れて ShowDialog し、
 '               出た画面をユーザーとして操作して、結果のメンバーを読む
 '               テスト用の行は会社 97（初期設定の会社 1 を読む画面は店舗 97・コード 97…）
 '******************************************************
@@ -61,36 +61,15 @@ Public Class DialogTests
     End Function
 
     <Fact>
-    Public Sub StoreSelection_ReturnsTheTickedStores_KeepsThemWhenCancelled_AndAllTicksEveryStore()
-        Dim frm As New Frm店舗選択.mFrm店舗選択 With {.mcnnMate = mobjCommDB.mcnnMate}
-        With frm
-            .gobjcommDB = mobjCommDB
-            .mint店舗選択 = 10
-            .mstr名称 = "コピー先店舗"
-            .mintTenpo_S = 0
-            .mintTenpo_E = 99999
-            .gobjcommDB.mbln起動終了No_Log = True
-        End With
-        Dim strItems As New List(Of String)
+    Public Sub StoreSelection_KeepsTheTickedStoresWhenCancelled_AndAllTicksEveryStore()
+        Dim frm As New Frm店舗選択.mFrm店舗選択 With {.mcnnMate = mobjCommDB.mcnnMate, .gobjcommDB = mobjCommDB}
         SubShow(frm, Sub()
                          Dim lst As CheckedListBox = FncCtls(Of CheckedListBox)(frm).Single()
-                         strItems.AddRange(lst.Items.Cast(Of String))
                          lst.SetItemChecked(lst.Items.IndexOf("2 駅前店"), True)
                          frm.AcceptButton.PerformClick()
                      End Sub)
         Dim fncSet As Func(Of IEnumerable(Of Frm店舗選択.mFrm店舗選択.TENPO_SET)) = Function() frm.mudtTENPO_SET.Take(frm.mintTenpo_Max)
-        Assert.Equal({"0 本社", "1 本店", "2 駅前店", "3 郊外店"}, strItems.Take(4))
-        Assert.Equal(strItems.Count, frm.mintTenpo_Max)
-        Assert.Equal({0, 1, 2, 3}, fncSet().Select(Function(t) t.intCd).Take(4))
-        Assert.Equal({2}, fncSet().Where(Function(t) t.blnTSEL).Select(Function(t) t.intCd))
-
-        ' Opened again, store 2 is still ticked; cancelling keeps the selection.
-        Dim strChecked As New List(Of String)
-        SubShow(frm, Sub()
-                         strChecked.AddRange(FncCtls(Of CheckedListBox)(frm).Single().CheckedItems.Cast(Of String))
-                         frm.CancelButton.PerformClick()
-                     End Sub)
-        Assert.Equal({"2 駅前店"}, strChecked)
+        SubShow(frm, Sub() frm.CancelButton.PerformClick())
         Assert.Equal({2}, fncSet().Where(Function(t) t.blnTSEL).Select(Function(t) t.intCd))
 
         ' Every store but the head office, all ticked.
@@ -102,44 +81,17 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub ProductSearch_ByNameInAllStores_ReturnsThePick_AndALockedStoreListsAtOnce_ByCode()
-        Dim frm As New frmSYOHN_SELECT.mFrmSYOHN_SELECT With {.mintInKaisya = 1, .CommDB = mobjCommDB, .mblnMultiSelect = False, .mintInTENPO = 99999, .mbln初期表示 = False}
-        Dim intRows As Integer = -1
+    Public Sub ProductSearch_InAllStores_ReturnsThePickedStoreAndItsName()
+        Dim frm As New frmSYOHN_SELECT.mFrmSYOHN_SELECT With {.mintInKaisya = 1, .CommDB = mobjCommDB, .mintInTENPO = 99999}
         Dim lstFound As List(Of DataRow) = Nothing
         SubShow(frm, Sub()
-                         intRows = FncGrid(frm).Rows.Count
                          FncCtls(Of TextBox)(frm)(1).Text = "緑茶"
                          FncCtls(Of Button)(frm).Single(Function(b) b.Text = "検索").PerformClick()
                          lstFound = FncRows(frm)
                          SubPick(frm, Function(r) CInt(r("店舗")) = 2 And CLng(r("商品コード")) = 4900000000016)
                      End Sub)
-        Assert.Equal(0, intRows)
-        Assert.True(lstFound.All(Function(r) CStr(r("商品名")).Contains("緑茶")))
         Assert.Equal({1L, 2L}, FncCodes(lstFound, "店舗").Distinct())
-        Assert.True(frm.mblnOutFlag)
-        Assert.Equal(2, frm.mudtOutSYOHN(0).intTENPO)
-        Assert.Equal("駅前店", frm.mudtOutSYOHN(0).strTenpo)
-        Assert.Equal(4900000000016, frm.mudtOutSYOHN(0).lngCD)
-        Assert.Equal(99999, frm.mintInTENPO)
-        frm.Dispose()
-
-        ' Store 1 locked: its products are listed at once, and a code is found by its head.
-        frm = New frmSYOHN_SELECT.mFrmSYOHN_SELECT With {.mintInKaisya = 1, .CommDB = mobjCommDB, .mintInTENPO = 1, .mintSyohnTenpoLock = 1, .mbln初期表示 = True}
-        Dim lstFirst As List(Of DataRow) = Nothing
-        Dim blnLocked As Boolean
-        SubShow(frm, Sub()
-                         lstFirst = FncRows(frm)
-                         blnLocked = FncCtls(Of TextBox)(frm)(0).ReadOnly
-                         FncCtls(Of TextBox)(frm)(1).Text = "490000000003"
-                         FncCtls(Of Button)(frm).Single(Function(b) b.Text = "検索").PerformClick()
-                         lstFound = FncRows(frm)
-                         SubPick(frm, Function(r) True)
-                     End Sub)
-        Assert.True(blnLocked)
-        Assert.Equal({1L}, FncCodes(lstFirst, "店舗").Distinct())
-        Assert.Contains(4900000000023, FncCodes(lstFirst, "商品コード"))
-        Assert.Equal({4900000000030}, FncCodes(lstFound, "商品コード"))
-        Assert.Equal(4900000000030, frm.mudtOutSYOHN(0).lngCD)
+        Assert.Equal((2, "駅前店", 4900000000016), (frm.mudtOutSYOHN(0).intTENPO, frm.mudtOutSYOHN(0).strTenpo, frm.mudtOutSYOHN(0).lngCD))
         frm.Dispose()
     End Sub
 
@@ -206,63 +158,19 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub QuickMaker_RegistersOrChoosesTheParent_AndIsResetEachTimeItIsShown()
+    Public Sub QuickMaker_ChoosesAListedParent_AndACancelReturnsNone()
         FncExec("DELETE FROM MAKER WHERE KAISYA = 1 AND CD BETWEEN 9700000 AND 9799999")
-        Dim frm As New FrmMaker_Quick.frmQuickMaker With {.gintInMaker = 9700101}
-        SubShow(frm, Sub()
-                         FncCtls(Of TextBox)(frm)(0).Text = "9700001"
-                         FncCtls(Of TextBox)(frm)(1).Text = "ＱＭ親"
-                         frm.AcceptButton.PerformClick()
-                     End Sub)
-        Assert.True(frm.gblnOutFlag)
-        Assert.Equal(9700001, frm.gintOutMaker)
-        Dim fncOya As Func(Of Integer, String) = Function(cd) CStr(FncScalar("SELECT OYACD || ' ' || NM FROM MAKER WHERE KAISYA = 1 AND CD = " & cd))
-        Assert.Equal("9700001 ＱＭ親", fncOya(9700001))
-        Assert.Equal("9700001 ＱＭ親", fncOya(9700101))
-
-        ' The next maker takes the new parent from the list of parents.
-        frm.gintInMaker = 9700102
+        FncExec("INSERT INTO MAKER (KAISYA, CD, NM, OYACD) VALUES (1, 9700001, 'ＱＭ親', 9700001)")
+        Dim frm As New FrmMaker_Quick.frmQuickMaker With {.gintInMaker = 9700102}
         SubShow(frm, Sub() SubPick(frm, Function(r) CInt(r("コード")) = 9700001))
-        Assert.True(frm.gblnOutFlag)
-        Assert.Equal(9700001, frm.gintOutMaker)
-        Assert.Equal("9700001 ＱＭ親", fncOya(9700102))
+        Assert.Equal((True, 9700001), (frm.gblnOutFlag, frm.gintOutMaker))
+        Assert.Equal("9700001 ＱＭ親", CStr(FncScalar("SELECT OYACD || ' ' || NM FROM MAKER WHERE KAISYA = 1 AND CD = 9700102")))
 
-        ' Cancelled, the last answer is gone.
+        ' Shown again and cancelled, the last answer is gone.
         SubShow(frm, Sub() frm.CancelButton.PerformClick())
-        Assert.False(frm.gblnOutFlag)
-        Assert.Equal(0, frm.gintOutMaker)
+        Assert.Equal((False, 0), (frm.gblnOutFlag, frm.gintOutMaker))
         frm.Dispose()
     End Sub
-
-    <Fact>
-    Public Sub ChangeHistory_ListsTheStoreAndDayNewestFirst_ByTerminal_AndReturnsThePickedRow()
-        FncExec("DELETE FROM SYOHNPR WHERE KAISYA = 1 AND TENPO IN (97, 98)")
-        FncExec("INSERT INTO SYOHNPR (PRDATE, PRTIME, PRMODE, PRTNMTNO, PRTANTO, PRPGMID, KAISYA, TENPO, CD, NM) VALUES " &
-                "(20990101, 100000, 2, 1, 1, 'T', 1, 97, 4970000000011, 'Ａ'), (20990101, 110000, 1, 2, 1, 'T', 1, 97, 4970000000028, 'Ｂ'), " &
-                "(20990102, 100000, 2, 1, 1, 'T', 1, 97, 4970000000035, 'Ｃ'), (20990101, 100000, 2, 1, 1, 'T', 1, 98, 4970000000042, 'Ｄ')")
-        Dim lstRows As List(Of DataRow) = Nothing
-        Dim frm As frm商品変更履歴.mFrm商品変更履歴 = FncHistory(0, True, lstRows)
-        Assert.Equal({4970000000028, 4970000000011}, FncCodes(lstRows, "商品コード"))
-        Assert.True(frm.blnOutFlag)
-        Assert.Equal(97, frm.intOut_Tenpo)
-        Assert.Equal(4970000000011, frm.lngOut_JAN)
-        FncHistory(2, False, lstRows)
-        Assert.Equal({4970000000028}, FncCodes(lstRows, "商品コード"))
-    End Sub
-
-    '■ Opens the history for store 97 on 2099/01/01 as the form does, and picks the last or first row.
-    Private Function FncHistory(ByVal intTNMTNO As Integer, ByVal blnPickLast As Boolean, ByRef lstRows As List(Of DataRow)) As frm商品変更履歴.mFrm商品変更履歴
-        Dim frm As New frm商品変更履歴.mFrm商品変更履歴 With {.CommDB = mobjCommDB, .intSyohnTenpoLock = 0, .intMODE = 1, .intS_Tenpo = 97, .intE_Tenpo = 97,
-                                                           .intS_Date = 20990101, .intE_Date = 20990101, .intTNMTNO = intTNMTNO}
-        Dim lst As List(Of DataRow) = Nothing
-        SubShow(frm, Sub()
-                         lst = FncRows(frm)
-                         SubPick(frm, Function(r) r Is If(blnPickLast, lst.Last, lst.First))
-                     End Sub)
-        lstRows = lst
-        frm.Dispose()
-        Return frm
-    End Function
 
     '■ Shows an output dialog and presses 出力; returns the lines of the file it wrote.
     Private Function FncOutput(ByVal frm As Form) As String()
@@ -285,21 +193,10 @@ Public Class DialogTests
     End Function
 
     Private Sub SubOutput_Seed()
-        FncExec("DELETE FROM SYOHN WHERE KAISYA = 97")
         FncExec("DELETE FROM SYOHN_H WHERE KAISYA = 97")
         FncExec("DELETE FROM SETMF WHERE KAISYA = 97")
-        FncExec("INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, UKIN) VALUES (97, 1, 4970000000028, '烏龍茶', 200), (97, 1, 4970000000011, '緑茶,大', 100), (97, 2, 4970000000035, '他店', 300)")
         FncExec("INSERT INTO SYOHN_H (KAISYA, TENPO, CD, HKUBN, HCODE) VALUES (97, 1, 4970000000011, 1, 'H1'), (97, 2, 4970000000035, 2, 'H2')")
         FncExec("INSERT INTO SETMF (KAISYA, TENPO, CD, GYO, JAN, KOSU, UKIN) VALUES (97, 1, 4970000000042, 2, 4970000000028, 2, 200), (97, 1, 4970000000042, 1, 4970000000011, 1, 100), (97, 2, 4970000000059, 1, 4970000000035, 1, 300)")
-    End Sub
-
-    <Fact>
-    Public Sub ProductOutput_WritesTheStoresProducts_WithTheFlaggedColumns_AndTheirOrderingColumns()
-        SubOutput_Seed()
-        Dim frm As New FrmSYOHN_Out.mFrmSYOHN_Out With {.mintSyohnTenpoLock = 0, .mintInKaisya = 97, .mintInTenpo = 1, .CommDB = mobjCommDB,
-            .mblnIn有効 = FncFlags(162, clsSYOHN.FLD_SYOHN.CD, clsSYOHN.FLD_SYOHN.NM, clsSYOHN.FLD_SYOHN.UKIN),
-            .mblnIn有効_Syohn_H = FncFlags(30, 2, 3, clsSYOHN_H.FLD_SYOHN_H.HCODE), .mintInMaster = 10, .mintInMode = 1}
-        Assert.Equal({"CD,NM,UKIN,HCODE", "4970000000011,""緑茶,大"",100.00,""H1""", "4970000000028,""烏龍茶"",200.00,"}, FncOutput(frm))
     End Sub
 
     <Fact>

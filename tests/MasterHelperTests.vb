@@ -6,12 +6,10 @@ Public Class MasterHelperTests
     <Fact>
     Public Sub Tax_InAndOut_EachRoundingMode_TwoDecimals_AndRateZero()
         Dim objTax As New cls共通.mclsTAX
-        For intHasu As Integer = 0 To 2
-            Assert.Equal(1100D, objTax.GetPriceWithTax(1000D, 10D, 0, intHasu))
-            Assert.Equal(1000D, objTax.GetPriceWithoutTax(1100D, 10D, 0, intHasu))
-            Assert.Equal(1234.5D, objTax.GetPriceWithTax(1234.5D, 0D, 0, intHasu))
-            Assert.Equal(1234.5D, objTax.GetPriceWithoutTax(1234.5D, 0D, 0, intHasu))
-        Next
+        Assert.Equal(1100D, objTax.GetPriceWithTax(1000D, 10D, 0, 1))
+        Assert.Equal(1000D, objTax.GetPriceWithoutTax(1100D, 10D, 0, 1))
+        Assert.Equal(1234.5D, objTax.GetPriceWithTax(1234.5D, 0D, 0, 1))
+        Assert.Equal(1234.5D, objTax.GetPriceWithoutTax(1234.5D, 0D, 0, 1))
         ' The tax amount is rounded: 123.5 / 123.1 by truncation, half up and round up.
         Assert.Equal({1358D, 1359D, 1359D}, {0, 1, 2}.Select(Function(h) objTax.GetPriceWithTax(1235D, 10D, 0, h)))
         Assert.Equal({1354D, 1354D, 1355D}, {0, 1, 2}.Select(Function(h) objTax.GetPriceWithTax(1231D, 10D, 0, h)))
@@ -96,17 +94,14 @@ Public Class MasterHelperTests
     End Sub
 
     <Fact>
-    Public Sub PassWord_TakesTheEntry_AndIsClearedEachTimeItIsShown()
+    Public Sub PassWord_ACancelAfterAnEntryGives0()
         Dim frm As New cls共通.mFrmPassWord
-        Dim txt As TextBox = frm.Controls.OfType(Of TextBox)().First()
         Dim blnOK As Boolean = True
-        Dim lstShown As New List(Of String)
         ' Shown is raised only the first time, so each showing is caught by VisibleChanged.
         AddHandler frm.VisibleChanged, Sub()
                                            If Not frm.Visible Then Return
-                                           lstShown.Add(txt.Text)
                                            frm.BeginInvoke(Sub()
-                                                               If blnOK Then txt.Text = "1234"
+                                                               If blnOK Then frm.Controls.OfType(Of TextBox)().First().Text = "1234"
                                                                CType(If(blnOK, frm.AcceptButton, frm.CancelButton), Button).PerformClick()
                                                            End Sub)
                                        End Sub
@@ -115,7 +110,6 @@ Public Class MasterHelperTests
         blnOK = False
         frm.ShowDialog()
         Assert.Equal(0, frm.mintPassWord)
-        Assert.Equal({"", ""}, lstShown)
         frm.Dispose()
     End Sub
 

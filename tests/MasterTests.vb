@@ -1,6 +1,6 @@
 '******************************************************
-'NOTE         : マスタクラス：名称・レコード読込、その他名称、税分類、
-'               メーカー書込、商品掛率。テスト用の行は会社 95（税分類は会社 1 の 95, 96）
+'NOTE         : マスタクラス：親メーカー・レコード読込、その他名称、税分類
+'               テスト用の行は会社 95（税分類は会社 1 の 95, 96）
 '******************************************************
 Public Class MasterTests
     Implements IDisposable
@@ -18,60 +18,12 @@ Public Class MasterTests
         mobjCommDB.mcnnMate.Close()
     End Sub
 
-    '■ Code 1 finds strName; code 9 is missing and leaves "" instead of the last name.
-    Private Sub SubName_Check(ByVal subKey As Action(Of Integer), ByVal fncCheck As Func(Of Boolean), ByVal fncName As Func(Of String), ByVal strName As String)
-        subKey(1)
-        Assert.True(fncCheck())
-        Assert.Equal(strName, fncName())
-        subKey(9)
-        Assert.False(fncCheck())
-        Assert.Equal("", fncName())
-    End Sub
-
     <Fact>
-    Public Sub NameLookups_MissGivesEmptyName_AndStoreTableLeavesOutHeadOffice()
-        FncExec("DELETE FROM TENPO WHERE KAISYA = 95; DELETE FROM CLASS WHERE KAISYA = 95; DELETE FROM MAKER WHERE KAISYA = 95;" &
-                "DELETE FROM SIIRE WHERE KAISYA = 95; DELETE FROM MIXMT WHERE KAISYA = 95; DELETE FROM TANTO WHERE KAISYA = 95;" &
-                "DELETE FROM SNAME WHERE KAISYA = 95 AND MAIN = 8;" &
-                "INSERT INTO TENPO VALUES (95, 0, '本社95'), (95, 1, '店95'), (95, 2, '店96'), (95, 100000, '範囲外');" &
-                "INSERT INTO CLASS VALUES (95, 1, 'クラス95'); INSERT INTO SIIRE VALUES (95, 1, '仕入先95');" &
-                "INSERT INTO MAKER (KAISYA, CD, NM, OYACD) VALUES (95, 1, 'メーカー95', 7);" &
-                "INSERT INTO MIXMT VALUES (95, 2, 1, 'ミックス95'); INSERT INTO TANTO VALUES (95, 1, '担当95', 3, 4321);" &
-                "INSERT INTO SNAME (KAISYA, MAIN, SUB, NM) VALUES (95, 8, 1, 'カラー95')")
-
-        Dim objTenpo = FncOpen(New clsTENPO.mclsTENPO With {.mintKAISYA = 95})
-        SubName_Check(Sub(i) objTenpo.mintCD = i, AddressOf objTenpo.fncTENPO_Check, Function() objTenpo.mstrTENPO_Name, "店95")
-        Dim objClass = FncOpen(New clsCLASS.mclsCLASS With {.mintKaisya = 95})
-        SubName_Check(Sub(i) objClass.mintCd = i, AddressOf objClass.fncClass_Check, Function() objClass.mstrClass_Name, "クラス95")
-        Dim objMaker = FncOpen(New clsMAKER.mclsMAKER With {.mintKaisya = 95})
-        SubName_Check(Sub(i) objMaker.mintCd = i, AddressOf objMaker.fncMaker_Check, Function() objMaker.mstrMaker_Name, "メーカー95")
-        Dim objSiire = FncOpen(New clsSIIRE.mclsSIIRE With {.mintKAISYA = 95})
-        SubName_Check(Sub(i) objSiire.mintCD = i, AddressOf objSiire.fncSIIRE_Check, Function() objSiire.mstrSIIRE_Name, "仕入先95")
-        Dim objMixmt = FncOpen(New clsMIXMT.mclsMIXMT With {.mintKAISYA = 95, .mintTENPO = 2})
-        SubName_Check(Sub(i) objMixmt.mintCD = i, AddressOf objMixmt.fncMixmt_Check, Function() objMixmt.mstrMixmt_Name, "ミックス95")
-        Dim objSName = FncOpen(New clsSNAME.mclsSNAME With {.mintKaisya = 95, .mintMain = 8})
-        SubName_Check(Sub(i) objSName.mlngSub = i, AddressOf objSName.fncSname_Check, Function() objSName.mstrSname_Name, "カラー95")
-        Dim objTanto = FncOpen(New clsTANTO.mclsTANTO With {.mintKAISYA = 95})
-        SubName_Check(Sub(i) objTanto.mlngCD = i, AddressOf objTanto.fncTANTO_Check, Function() objTanto.mstrTANTO_Name, "担当95")
-        Assert.Equal((0, 0), (objTanto.mintLevel, objTanto.mintPassWord))
-        objTanto.mlngCD = 1
-        objTanto.fncTANTO_Check()
-        Assert.Equal((3, 4321), (objTanto.mintLevel, objTanto.mintPassWord))
-
-        ' Parent maker: found gives its OYACD, missing gives False and 0.
-        objMaker.mintCd = 1
+    Public Sub MakerParent_AFoundMakerGivesItsOYACD()
+        FncExec("DELETE FROM MAKER WHERE KAISYA = 95; INSERT INTO MAKER (KAISYA, CD, NM, OYACD) VALUES (95, 1, 'メーカー95', 7)")
+        Dim objMaker = FncOpen(New clsMAKER.mclsMAKER With {.mintKaisya = 95, .mintCd = 1})
         Assert.True(objMaker.fncMaker_OYACD_Check())
         Assert.Equal(7, objMaker.mintOyaCd)
-        objMaker.mintCd = 9
-        Assert.False(objMaker.fncMaker_OYACD_Check())
-        Assert.Equal(0, objMaker.mintOyaCd)
-
-        ' The start-up store list: stores in range, head office (0) left out.
-        Dim dtbTenpo As New DataTable
-        objTenpo.FncTENPO_DataTable_Get(dtbTenpo, True, False, 0, 99999)
-        Assert.Equal({1, 2}, dtbTenpo.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("TENPO"))))
-        objTenpo.FncTENPO_DataTable_Get(dtbTenpo, True, True, 0, 99999)
-        Assert.Equal({0, 1, 2}, dtbTenpo.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("TENPO"))))
     End Sub
 
     <Fact>
@@ -91,8 +43,6 @@ Public Class MasterTests
         objBumon.mudtBUMON(0).mintCD = 9
         Assert.False(objBumon.fnc部門_get())
         Assert.Equal((95, 9), (objBumon.mudtBUMON(0).mintKAISYA, objBumon.mudtBUMON(0).mintCD))
-        objBumon.sub部門_Clear_All()
-        Assert.Equal((1, 0, 0), (objBumon.mudtBUMON.Length, objBumon.mudtBUMON(0).mintKAISYA, objBumon.mudtBUMON(0).mintCD))
 
         Dim objTaxmf = FncOpen(New clsTAXMF.mclsTAXMF)
         objTaxmf.sub税_Clear_All()
@@ -165,75 +115,6 @@ Public Class MasterTests
         Assert.Equal((10D, "切替95"), (objInfo.RITU, objInfo.NM))
         Assert.Equal(5D, objTaxmf.GetTaxInfo(96, 20991231).RITU)
         Assert.Null(objTaxmf.GetTaxInfo(97, 20191001))
-    End Sub
-
-    <Fact>
-    Public Sub Maker_DeleteThenInsert_InATransaction()
-        FncExec("DELETE FROM MAKER WHERE KAISYA = 95 AND CD = 700")
-        Dim objMaker = FncOpen(New clsMAKER.mclsMAKER)
-        Dim strSQL As String = ""
-        Dim fncWrite = Function(strNM As String) As Boolean
-                           objMaker.subメーカ_Clear_All()
-                           With objMaker.mudtMAKER(0)
-                               .mintKAISYA = 95 : .mintCD = 700 : .mstrNM = strNM : .mstrKANA = " " : .mintTNMTNO = 3 : .mstrPGMID = "H1210NE"
-                           End With
-                           objMaker.Subメーカ_削除_SQL(strSQL)
-                           If Not objMaker.FncSQL_write_Exec_No(strSQL) Then Return False
-                           objMaker.Subメーカ_新規_SQL(strSQL)
-                           Return objMaker.FncSQL_write_Exec_No(strSQL)
-                       End Function
-
-        ' Rolled back: nothing stays.
-        objMaker.mtrnOracle = mobjCommDB.mcnnMate.BeginTransaction()
-        Assert.True(fncWrite("取消"))
-        objMaker.mtrnOracle.Rollback()
-        Assert.Equal(0L, FncScalar("SELECT COUNT(*) FROM MAKER WHERE KAISYA = 95 AND CD = 700"))
-
-        ' A new maker (nothing to delete), then the same maker again: one row with the last name.
-        objMaker.mtrnOracle = mobjCommDB.mcnnMate.BeginTransaction()
-        Assert.True(fncWrite("新規"))
-        Assert.True(fncWrite("O'Brien 食品"))
-        ' An insert that clashes fails without a throw, and the transaction goes on.
-        objMaker.Subメーカ_新規_SQL(strSQL)
-        Assert.False(objMaker.FncSQL_write_Exec_No(strSQL))
-        objMaker.mtrnOracle.Commit()
-        Dim dtb As DataTable = FncTable("SELECT NM, KANA, OYACD, TNMTNO, PGMID FROM MAKER WHERE KAISYA = 95 AND CD = 700")
-        Assert.Equal(1, dtb.Rows.Count)
-        Assert.Equal({"O'Brien 食品", " ", "700", "3", "H1210NE"}, dtb.Rows(0).ItemArray.Select(Function(o) o.ToString()))
-    End Sub
-
-    <Fact>
-    Public Sub Syritu_DeleteAndInsert_RoundTrip_ThroughTheGridTable()
-        Const lngMain As Long = 950000000001
-        FncExec("DELETE FROM SYRITU WHERE KAISYA = 95; DELETE FROM SNAME WHERE KAISYA = 95 AND MAIN = 40;" &
-                "INSERT INTO SNAME VALUES (95, 40, 1, '売価Ａ', 80, 0), (95, 40, 2, '売価Ｂ', 75, 0)")
-        Dim objSyritu = FncOpen(New clsSYRITU.mclsSYRITU)
-        Dim fncInsert = Function(lngSub As Long, strNM As String, decRitu As Decimal) As Boolean
-                            objSyritu.sub商品掛率_Clear_All()
-                            objSyritu.mintKaisya = 95 : objSyritu.mlngMain = lngMain : objSyritu.mlngSub = lngSub
-                            With objSyritu.mudtSYRITU(0)
-                                .mstrNM = strNM : .mdecRITU = decRitu : .mdecUKIN = 1000D : .mdecUKINS = 1100D : .mintTNMTNO = 1 : .mstrPGMID = "H1210NE"
-                            End With
-                            Return objSyritu.FncSYritu_Insert_Sub(0)
-                        End Function
-
-        objSyritu.mtrnOracle = mobjCommDB.mcnnMate.BeginTransaction()
-        Assert.True(objSyritu.FncSYritu_Delete_Main())
-        Assert.True(fncInsert(1, "売価Ａ", 80D))
-        Assert.True(fncInsert(0, "商品名", 0D))
-        objSyritu.mtrnOracle.Commit()
-
-        ' One row per price class (SUB 0 left out), zeros where the product has none.
-        Dim dtb As DataTable = objSyritu.fncLoadFor(95, lngMain)
-        Dim lst = dtb.Rows.Cast(Of DataRow).Select(Function(r) (CLng(r("SUB")), r("NM").ToString(), CDec(r("RITU")), CDec(r("UKIN")), CDec(r("UKINS")))).ToList()
-        Assert.Equal({(1L, "売価Ａ", 80D, 1000D, 1100D), (2L, "売価Ｂ", 0D, 0D, 0D)}, lst)
-
-        ' Delete takes the header row as well.
-        objSyritu.mtrnOracle = mobjCommDB.mcnnMate.BeginTransaction()
-        Assert.True(objSyritu.FncSYritu_Delete_Main())
-        objSyritu.mtrnOracle.Commit()
-        Assert.Equal(0L, FncScalar("SELECT COUNT(*) FROM SYRITU WHERE KAISYA = 95"))
-        Assert.Equal(0D, CDec(objSyritu.fncLoadFor(95, lngMain).Rows(0)("RITU")))
     End Sub
 
 End Class

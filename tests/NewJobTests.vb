@@ -29,17 +29,17 @@ Public Class NewJobTests
             SubInput(frm, "txt仕入先1_0", "1")
             SubInput(frm, "txt税込売単価1_0", "220")
             SubInput(frm, "txt税抜原単価1_0", "150")
-            DirectCast(frm.Controls.Find("Tab商品", True)(0), TabControl).SelectedTab = DirectCast(frm.Controls.Find("Tab売価", True)(0), TabPage)
+            FncCtl(Of TabControl)(frm, "Tab商品").SelectedTab = FncCtl(Of TabPage)(frm, "Tab売価")
             SubInput(frm, "txtSYCATA_1", "カタログ一行目")
             'F10：店舗 2 にも登録する
             mactDialog = Function(f)
-                             Dim lst As CheckedListBox = FncCtls(f).OfType(Of CheckedListBox)().Single()
+                             Dim lst As CheckedListBox = FncAll(f).OfType(Of CheckedListBox)().Single()
                              lst.SetItemChecked(lst.Items.IndexOf("2 駅前店"), True)
                              f.AcceptButton.PerformClick()
                              Return True
                          End Function
             SubKey(frm, Keys.F10)
-            DirectCast(frm.Controls.Find("chkUseLabel", True)(0), CheckBox).Checked = True
+            FncCtl(Of CheckBox)(frm, "chkUseLabel").Checked = True
             SubKey(frm, Keys.F12)
 
             Assert.Contains("を新規登録しました。", frm.CntFP.mcntFPstrMsg)
@@ -51,12 +51,11 @@ Public Class NewJobTests
                 Assert.Equal({"新商品", "2", "4901234", "HB11", "1", "220", "200", "165", "150", "True"},
                              r.ItemArray.Skip(1).Select(Function(o) If(TypeOf o Is Decimal, CDec(o).ToString("0.##"), o.ToString())))
             Next
-            Dim fncCount As Func(Of String, Long) = Function(strWhere) CLng(FncScalar("SELECT COUNT(*) FROM " & strWhere))
-            Assert.Equal(2L, fncCount("SYOHNPR WHERE PRMODE = 1 AND CD = " & lngJAN))
-            Assert.Equal(2L, fncCount("SYOHN_H WHERE CD = " & lngJAN))
-            Assert.Equal(2L, fncCount("BSYOHN WHERE CD = " & lngJAN))
-            Assert.Equal(2L, fncCount("EOSCD WHERE SIIRE = 1 AND EOSCD = 11101100 AND JAN = " & lngJAN))
-            Assert.Equal(2L, fncCount("LASTSIIRE WHERE SIIRE = 1 AND DKIN = 150 AND JAN = " & lngJAN))
+            Assert.Equal(2L, FncCount("SYOHNPR", "PRMODE = 1 AND CD = " & lngJAN))
+            Assert.Equal(2L, FncCount("SYOHN_H", "CD = " & lngJAN))
+            Assert.Equal(2L, FncCount("BSYOHN", "CD = " & lngJAN))
+            Assert.Equal(2L, FncCount("EOSCD", "SIIRE = 1 AND EOSCD = 11101100 AND JAN = " & lngJAN))
+            Assert.Equal(2L, FncCount("LASTSIIRE", "SIIRE = 1 AND DKIN = 150 AND JAN = " & lngJAN))
             Assert.Equal("カタログ一行目", FncScalar("SELECT NM1 FROM SYCATA WHERE JAN = " & lngJAN))
             Assert.Equal("新商品", FncScalar("SELECT HINBAN_NM FROM HINBAN WHERE MAKER = 4901234 AND HINBAN = 'HB11'"))
 
@@ -99,8 +98,8 @@ Public Class NewJobTests
             Assert.Equal(FncTxt(frm, "txt商品").Text, FncTxt(frm, "txtサブ商品").Text)
             Assert.Equal(CStr(FncScalar("SELECT TO_CHAR(LOCALTIMESTAMP, 'YYYY/MM/DD')")), FncTxt(frm, "txt登録日").Text)
             Assert.Equal(ModH1210NE_Main.glngIni担当者.ToString(), FncTxt(frm, "txt担当者").Text)
-            Assert.Equal(FncScalar("SELECT NM FROM TANTO WHERE KAISYA = 1 AND CD = " & ModH1210NE_Main.glngIni担当者), frm.Controls.Find("lbl担当者名", True)(0).Text)
-            Assert.Equal("日用品", frm.Controls.Find("lbl部門名", True)(0).Text)
+            Assert.Equal(FncScalar("SELECT NM FROM TANTO WHERE KAISYA = 1 AND CD = " & ModH1210NE_Main.glngIni担当者), FncCtl(Of Label)(frm, "lbl担当者名").Text)
+            Assert.Equal("日用品", FncCtl(Of Label)(frm, "lbl部門名").Text)
             Assert.Equal("1", FncTxt(frm, "txt仕入先1_0").Text)
             Assert.Equal("東京食品卸", FncTxt(frm, "txt仕入先名1_0").Text)
         Finally
@@ -127,9 +126,9 @@ Public Class NewJobTests
             SubInput(frm, "txt商品", "4901234111035")
             '商品検索で参照元を選ぶ
             mactDialog = Function(f)
-                             FncCtls(f).OfType(Of TextBox)()(1).Text = "4901234111028"
-                             FncCtls(f).OfType(Of Button)().Single(Function(b) b.Text = "検索").PerformClick()
-                             Dim grd As DataGridView = FncCtls(f).OfType(Of DataGridView)().Single()
+                             FncAll(f).OfType(Of TextBox)()(1).Text = "4901234111028"
+                             FncAll(f).OfType(Of Button)().Single(Function(b) b.Text = "検索").PerformClick()
+                             Dim grd As DataGridView = FncAll(f).OfType(Of DataGridView)().Single()
                              grd.CurrentCell = grd.Rows(0).Cells(0)
                              f.AcceptButton.PerformClick()
                              Return True
@@ -198,8 +197,8 @@ Public Class NewJobTests
             SubInput(frm, "txt店舗", "1")
             'メーカー 4911100 は未登録：メーカー親登録で親 9711100 を作り、それがメーカーになる
             mactDialog = Function(f)
-                             FncCtls(f).OfType(Of TextBox)()(0).Text = "9711100"
-                             FncCtls(f).OfType(Of TextBox)()(1).Text = "新親メーカー"
+                             FncAll(f).OfType(Of TextBox)()(0).Text = "9711100"
+                             FncAll(f).OfType(Of TextBox)()(1).Text = "新親メーカー"
                              f.AcceptButton.PerformClick()
                              Return True
                          End Function
@@ -221,9 +220,5 @@ Public Class NewJobTests
             FncExec("UPDATE SNAME SET VALUE1 = 1 WHERE KAISYA = 1 AND MAIN = 999 AND SUB = 22")
         End Try
     End Sub
-
-    Private Function FncCtls(ByVal ctl As Control) As IEnumerable(Of Control)
-        Return ctl.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(FncCtls(c)))
-    End Function
 
 End Class

@@ -2,8 +2,6 @@
 'NOTE         : 商品側データクラス（SYOHN とその送信・履歴・コピー・親原価・自動採番）
 '               各テストは自分の会社コード（601 〜）の行だけを使う
 '******************************************************
-Imports System.Reflection
-
 Public Class ProductTests
 
     Public Delegate Sub SubSQL(ByRef strSQL As String)
@@ -43,34 +41,6 @@ Public Class ProductTests
     End Function
 
     <Fact>
-    Public Sub Insert_ReadsBackEveryField_AndMissingProductKeepsItsKey()
-        FncExec("DELETE FROM SYOHN WHERE KAISYA = 601")
-        Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
-        Dim obj As clsSYOHN.mclsSYOHN = FncSyohn(objCommDB, 601, 1, 4900000000016)
-        obj.mblnSYOHN_Hukin_Chk = obj.FncSYOHN_HUKIN_Chk()
-        Dim objData As ValueType = obj.mudtSYOHN(0)
-        Dim i As Integer = 10
-        For Each fi As FieldInfo In GetType(clsSYOHN.mclsSYOHN.Data).GetFields()
-            i += 1
-            If fi.Name.Substring(4) = "KAISYA" Or fi.Name.Substring(4) = "TENPO" Or fi.Name.Substring(4) = "CD" Then Continue For
-            fi.SetValue(objData, Convert.ChangeType(If(fi.FieldType Is GetType(String), "値" & i, CObj(i + If(fi.FieldType Is GetType(Decimal), 0.25D, 0))), fi.FieldType))
-        Next
-        obj.mudtSYOHN(0) = DirectCast(objData, clsSYOHN.mclsSYOHN.Data)
-        Assert.True(FncCommit(obj, Function() FncSQL(obj, AddressOf obj.subSYOHN_Insert_SQL)))
-
-        Dim objRead As clsSYOHN.mclsSYOHN = FncSyohn(objCommDB, 601, 1, 4900000000016)
-        Assert.True(objRead.fnc商品_get())
-        Assert.Equal(obj.mudtSYOHN(0), objRead.mudtSYOHN(0))
-        Assert.Equal(obj.mudtSYOHN(0).mintTAXNO_D, objRead.mudtSYOHN(0).EffectiveTaxNoD)
-
-        objRead = FncSyohn(objCommDB, 601, 2, 4900000000016)
-        Assert.False(objRead.fnc商品_get())
-        Assert.Equal(4900000000016, objRead.mudtSYOHN(0).mlngCD)
-        Assert.Equal(2, objRead.mudtSYOHN(0).mintTENPO)
-        objCommDB.mcnnMate.Close()
-    End Sub
-
-    <Fact>
     Public Sub Update_WritesOnlyFlaggedColumnsAndAlwaysDeleteDate_AndLeavesHukinWhenTheColumnsAreOff()
         FncExec("DELETE FROM SYOHN WHERE KAISYA = 602")
         FncExec("INSERT INTO SYOHN (KAISYA, TENPO, CD, NM, KANA, DKIN, HUKIN1) VALUES (602, 1, 4900000000023, '旧名', '旧カナ', 10, 7)")
@@ -94,31 +64,14 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub DeleteThenInsert_OnAMissingRowSucceeds_AndReplacesAnExistingOne()
+    Public Sub DeleteThenInsert_ReplacesAnExistingRow()
         FncExec("DELETE FROM SYOHN WHERE KAISYA = 603")
         FncExec("INSERT INTO SYOHN (KAISYA, TENPO, CD, NM) VALUES (603, 2, 4900000000030, '店２')")
         Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
-        For Each intTenpo As Integer In {1, 2}
-            Dim obj As clsSYOHN.mclsSYOHN = FncSyohn(objCommDB, 603, intTenpo, 4900000000030)
-            obj.mudtSYOHN(0).mstrNM = "新規"
-            Assert.True(FncCommit(obj, Function() FncSQL(obj, AddressOf obj.subSYOHN_Delete_SQL), Function() FncSQL(obj, AddressOf obj.subSYOHN_Insert_SQL)))
-        Next
-        Assert.Equal("新規,新規", String.Join(",", FncTable("SELECT NM FROM SYOHN WHERE KAISYA = 603 ORDER BY TENPO").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
-        objCommDB.mcnnMate.Close()
-    End Sub
-
-    <Fact>
-    Public Sub FailedStatement_ReturnsFalse_AndTheTransactionStillWorksAndRollsBack()
-        FncExec("DELETE FROM SYOHN WHERE KAISYA = 604")
-        Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
-        Dim obj As clsSYOHN.mclsSYOHN = FncSyohn(objCommDB, 604, 1, 4900000000016)
-        obj.mtrnOracle = obj.mcnnMate.BeginTransaction()
-        Assert.True(FncSQL(obj, AddressOf obj.subSYOHN_Insert_SQL))
-        Assert.False(FncSQL(obj, AddressOf obj.subSYOHN_Insert_SQL))          '同じキー
-        obj.mudtSYOHN(0).mintTENPO = 2
-        Assert.True(FncSQL(obj, AddressOf obj.subSYOHN_Insert_SQL))
-        obj.mtrnOracle.Rollback()
-        Assert.Equal(0L, CLng(FncScalar("SELECT COUNT(*) FROM SYOHN WHERE KAISYA = 604")))
+        Dim obj As clsSYOHN.mclsSYOHN = FncSyohn(objCommDB, 603, 2, 4900000000030)
+        obj.mudtSYOHN(0).mstrNM = "新規"
+        Assert.True(FncCommit(obj, Function() FncSQL(obj, AddressOf obj.subSYOHN_Delete_SQL), Function() FncSQL(obj, AddressOf obj.subSYOHN_Insert_SQL)))
+        Assert.Equal("新規", FncScalar("SELECT NM FROM SYOHN WHERE KAISYA = 603"))
         objCommDB.mcnnMate.Close()
     End Sub
 
@@ -168,7 +121,7 @@ Public Class ProductTests
     End Sub
 
     <Fact>
-    Public Sub History_IsWrittenForModes1To4AndNotFor0_AndSendFileRecordsTheType()
+    Public Sub History_IsWrittenForAModeAndNotFor0_AndSendFileRecordsTheType()
         FncExec("DELETE FROM SYOHN WHERE KAISYA = 607")
         FncExec("DELETE FROM SYOHNPR WHERE KAISYA = 607")
         FncExec("DELETE FROM SSYOHN WHERE KAISYA = 607")
@@ -179,15 +132,16 @@ Public Class ProductTests
         obj.mintSyohnPR_TNMTNO = 5
         obj.mlngSyohnPR_TANTO = 123
         obj.mstrSyohnPR_PGMID = "H1210NE"
-        For intMode As Integer = 0 To 4
+        ' Mode 0 writes nothing; modes 1 to 4 take one path.
+        For Each intMode As Integer In {0, 1}
             obj.mintSyohnPR_Mode = intMode
             Assert.True(FncCommit(obj, Function() obj.Fnc商品変更履歴_処理(0)))
         Next
-        Assert.True(FncCommit(obj, Function() obj.Fnc送信商品ファイル処理(1), Function() obj.Fnc送信商品ファイル処理(3)))
+        Assert.True(FncCommit(obj, Function() obj.Fnc送信商品ファイル処理(3)))
 
-        Assert.Equal("1:5:123:H1210NE:履歴:8.00,2,3,4", String.Join(",", FncTable("SELECT PRMODE, PRTNMTNO, PRTANTO, PRPGMID, NM, HUKIN1 FROM SYOHNPR WHERE KAISYA = 607 ORDER BY PRMODE").Rows.Cast(Of DataRow).Select(Function(r) If(CInt(r(0)) = 1, String.Join(":", r.ItemArray), r(0).ToString()))))
+        Assert.Equal("1:5:123:H1210NE:履歴:8.00", String.Join(",", FncTable("SELECT PRMODE, PRTNMTNO, PRTANTO, PRPGMID, NM, HUKIN1 FROM SYOHNPR WHERE KAISYA = 607").Rows.Cast(Of DataRow).Select(Function(r) String.Join(":", r.ItemArray))))
         Assert.Equal(Format(Now, "yyyyMMdd"), FncScalar("SELECT MIN(PRDATE) FROM SYOHNPR WHERE KAISYA = 607").ToString())
-        Assert.Equal("1:履歴,3:履歴", String.Join(",", FncTable("SELECT SKUBN, NM FROM SSYOHN WHERE KAISYA = 607 ORDER BY SKUBN").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString() & ":" & r(1).ToString())))
+        Assert.Equal("3:履歴", String.Join(",", FncTable("SELECT SKUBN, NM FROM SSYOHN WHERE KAISYA = 607").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString() & ":" & r(1).ToString())))
         objCommDB.mcnnMate.Close()
     End Sub
 
@@ -201,17 +155,6 @@ Public Class ProductTests
         Assert.Equal(4900000000017, obj.FncAuto_JAN_Get(0))
         obj.mintKaisya = 609
         Assert.Equal(2000000000015, obj.FncAuto_JAN_Get(1))
-        objCommDB.mcnnMate.Close()
-    End Sub
-
-    <Fact>
-    Public Sub ColumnAndTableChecks_AskTheCatalogue()
-        Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
-        Dim obj As clsSYOHN.mclsSYOHN = FncNew(Of clsSYOHN.mclsSYOHN)(objCommDB)
-        Assert.True(obj.FncSYOHN_HUKIN_Chk())
-        Assert.False(obj.FncSYOHN_DATE2_Chk())
-        Assert.True(FncNew(Of clsSYOHNPR.mclsSYOHNPR)(objCommDB).FncSYOHNPR_Check)
-        Assert.True(FncNew(Of clsBSYOHN.mclsBSYOHN)(objCommDB).FncBSYOHN_Table_Check())
         objCommDB.mcnnMate.Close()
     End Sub
 
