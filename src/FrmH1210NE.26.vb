@@ -57,10 +57,10 @@ Partial Public Class FrmH1210NE
         Select Case intTAG
             Case 97, 98, 99, 100, 101, 102, 103, 104, 105, 106
 
-                ' The box left holds a number once its own check has run. Its partner may still be
-                ' blank (sub画面初期化 blanks both, a new product sets neither), which counts as 0.
+                ' CType throws on empty or non-numeric text, so both boxes of a pair must hold a
+                ' number.
                 intKyaku4 = CType(cntTextBox(intTAG).Text, Decimal)
-                intHinmei = CType(fncAnyTrim(cntTextBox(intTAG + F店舗).Text), Decimal)
+                intHinmei = CType(cntTextBox(intTAG + F店舗).Text, Decimal)
                 If intHinmei = 0 Then
                     ' Category 2 copies the amount unchanged. Any other category goes through
                     ' gobjTax. An empty or non-numeric category throws here.
@@ -82,7 +82,7 @@ Partial Public Class FrmH1210NE
 
             Case 107, 108, 109, 110, 111, 112, 113, 114, 115, 116
 
-                intKyaku4 = CType(fncAnyTrim(cntTextBox(intTAG - F店舗).Text), Decimal)
+                intKyaku4 = CType(cntTextBox(intTAG - F店舗).Text, Decimal)
                 intHinmei = CType(cntTextBox(intTAG).Text, Decimal)
                 If intKyaku4 = 0 Then
                     If CInt(Me.txt税区分売上.Text) = 2 Then

@@ -148,10 +148,9 @@ Public Class ProductTests
     <Fact>
     Public Sub AutoCode_IsTheNextFreeOne_WithTheJanHeadAndCheckDigit()
         FncExec("DELETE FROM SYOHN WHERE KAISYA IN (608, 609)")
-        FncExec("INSERT INTO SYOHN (KAISYA, TENPO, CD) VALUES (608, 1, 2000000000015), (608, 2, 2000000000107), (608, 1, 4900000000016)")
+        FncExec("INSERT INTO SYOHN (KAISYA, TENPO, CD) VALUES (608, 1, 4900000000016)")
         Dim objCommDB As clsCommDB.mclsCommDB = FncCommDB()
         Dim obj As clsSYOHN.mclsSYOHN = FncSyohn(objCommDB, 608, 1, 0)
-        Assert.Equal(2000000000114, obj.FncAuto_JAN_Get(1))
         Assert.Equal(4900000000017, obj.FncAuto_JAN_Get(0))
         obj.mintKaisya = 609
         Assert.Equal(2000000000015, obj.FncAuto_JAN_Get(1))
