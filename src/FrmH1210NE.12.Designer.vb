@@ -74,7 +74,7 @@ Partial Public Class FrmH1210NE
         Me.txt店舗.NnsErrValue = False
         Me.txt店舗.NnsExitCheck = True
         Me.txt店舗.NnsFormat = ""
-        Me.txt店舗.NnsMaxByte = 4
+        Me.txt店舗.NnsMaxByte = 5
         Me.txt店舗.NnsMaxValue = New Decimal(New Integer() {99998, 0, 0, 0})
         Me.txt店舗.NnsMinValue = New Decimal(New Integer() {1, 0, 0, 0})
         Me.txt店舗.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMERIC
