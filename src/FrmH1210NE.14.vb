@@ -138,7 +138,7 @@ Partial Public Class FrmH1210NE
                                 lbl商品.Left = .mintPos1
                                 txt商品.Left = .mintPos2
                                 lbl商品コメント.Left = .mintPos3
-                                lbl商品.TabIndex = .mintIndex
+                                txt商品.TabIndex = .mintIndex
                                 txt商品.TabStop = CBool(.mintTabStop)
                                 txt商品.Tag = .mintTag
                                 gobjSyohn.mbln有効(intCtlIndex) = True
@@ -1627,7 +1627,7 @@ Partial Public Class FrmH1210NE
                             If (.mintLevel >= gintIni端末Level) Or (.mintLevel >= gintIni担当Level) Then
                                 lbl発注区分.Visible = True
                                 txt発注区分.Visible = True
-                                lbl発注区分.Visible = True
+                                lbl発注区分コメント.Visible = True
                                 lbl発注区分.Text = .mstrName
                                 lbl発注区分.Top = .mintLine
                                 txt発注区分.Top = .mintLine
@@ -2118,6 +2118,7 @@ Partial Public Class FrmH1210NE
                             If gblnIsDispGenkaPres = True And ((.mintLevel >= gintIni端末Level) Or (.mintLevel >= gintIni担当Level)) Then
                                 lbl原価.Visible = True
                                 txt原価.Visible = True
+                                lbl原価.Text = .mstrName
                                 lbl原価.Top = .mintLine
                                 txt原価.Top = .mintLine
                                 lbl原価.Left = .mintPos1
