@@ -93,7 +93,7 @@ Partial Public Class FrmH1210NE
             lngCheck = fncCheckEOSCD(lngEOSCD, intSIIRE)
             ' A nonzero result is the product code already using this supplier item code.
             If lngCheck <> 0 Then
-                strERR_MSG = strERR_MSG & "仕入単品ｺｰﾄﾞ=" & txt仕入単品CD1.Text & _
+                strERR_MSG = strERR_MSG & "仕入単品ｺｰﾄﾞ=" & If(gintMultiTax = 0, txt仕入単品CD1_0.Text, txt仕入単品CD1.Text) & _
                              " は既に 商品ｺｰﾄﾞ=" & lngCheck.ToString & _
                              " で使用されています。" & vbCrLf
             End If
@@ -109,7 +109,7 @@ Partial Public Class FrmH1210NE
         If lngEOSCD <> 0 AndAlso lngEOSCD <> glngOldEosCd2 Then
             lngCheck = fncCheckEOSCD(lngEOSCD, intSIIRE)
             If lngCheck <> 0 Then
-                strERR_MSG = strERR_MSG & "仕入単品ｺｰﾄﾞ=" & txt仕入単品CD2.Text & _
+                strERR_MSG = strERR_MSG & "仕入単品ｺｰﾄﾞ=" & If(gintMultiTax = 0, txt仕入単品CD2_0.Text, txt仕入単品CD2.Text) & _
                              " は既に 商品ｺｰﾄﾞ=" & lngCheck.ToString & _
                              " で使用されています。" & vbCrLf
             End If
@@ -125,7 +125,7 @@ Partial Public Class FrmH1210NE
         If lngEOSCD <> 0 AndAlso lngEOSCD <> glngOldEosCd3 Then
             lngCheck = fncCheckEOSCD(lngEOSCD, intSIIRE)
             If lngCheck <> 0 Then
-                strERR_MSG = strERR_MSG & "仕入単品ｺｰﾄﾞ=" & txt仕入単品CD3.Text & _
+                strERR_MSG = strERR_MSG & "仕入単品ｺｰﾄﾞ=" & If(gintMultiTax = 0, txt仕入単品CD3_0.Text, txt仕入単品CD3.Text) & _
                              " は既に 商品ｺｰﾄﾞ=" & lngCheck.ToString & _
                              " で使用されています。" & vbCrLf
             End If
@@ -167,7 +167,7 @@ Partial Public Class FrmH1210NE
                 If (Check_TaxPrice(txt税込売単価1_0, txt税抜売単価1_0, txt税区分売上.Text)) Then Exit Function
                 If (Check_TaxPrice(txt税込原単価1_0, txt税抜原単価1_0, txt税区分仕入.Text)) Then Exit Function
                 If (Check_TaxPrice(txt税込特売価_0, txt税抜特売価_0, txt税区分売上.Text)) Then Exit Function
-                If (Check_TaxPrice(txt税込特原価_0, txt税抜特原価_0, txt税区分売上.Text)) Then Exit Function
+                If (Check_TaxPrice(txt税込特原価_0, txt税抜特原価_0, txt税区分仕入.Text)) Then Exit Function
 
                 If (Check_TaxPrice(txt税込売単価2_0, txt税抜売単価2_0, txt税区分売上.Text)) Then Exit Function
                 If (Check_TaxPrice(txt税込原単価2_0, txt税抜原単価2_0, txt税区分仕入.Text)) Then Exit Function

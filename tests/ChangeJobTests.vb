@@ -172,6 +172,12 @@ Public Class ChangeJobTests
             SubInput(frm, "txt商品", lngJAN.ToString())
             SubInput(frm, "txt商品名", "一度目")
 
+            '他の商品の仕入単品コードは、そのコードを示して確認する（いいえで止まる）
+            SubInput(frm, "txt仕入単品CD1_0", "100001")
+            SubKey(frm, Keys.F12)
+            Assert.StartsWith("仕入単品ｺｰﾄﾞ=100001 は既に 商品ｺｰﾄﾞ=4900000000016 で", mlstMsg.Last())
+            SubInput(frm, "txt仕入単品CD1_0", "100052")
+
             '送信ファイルの書込みをＤＢが断ると、先に書いた商品も残らない
             FncExec("ALTER TABLE SSYOHN ADD CONSTRAINT H10_NG CHECK (CD <> " & lngJAN & ") NOT VALID")
             Try
