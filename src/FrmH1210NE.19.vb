@@ -299,10 +299,10 @@ Partial Public Class FrmH1210NE
 
             End If
             '売上単価２(戻し)
-            If Me.mbln有効(138) = True Then
+            If Me.mbln有効(147) = True Then
                 gobjSyohn.mudtSYOHN(i).mdecUKINS1_K2 = CDec(Me.txt税込売価2_2.Text)
             End If
-            If Me.mbln有効(139) = True Then
+            If Me.mbln有効(148) = True Then
                 gobjSyohn.mudtSYOHN(i).mdecUKIN1_K2 = CDec(Me.txt税抜売価2_2.Text)
             End If
             '税分類
