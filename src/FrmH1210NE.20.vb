@@ -145,7 +145,9 @@ EndRoutine:
                     strSQL = ""                   ''SQL文初期化
                     .Subセット物_新規_SQL(strSQL)
 
-                    m_blnRtn = .FncSQL_write_Exec_No(strSQL)
+                    If .FncSQL_write_Exec_No(strSQL) = False Then
+                        m_blnRtn = False
+                    End If
 
                 End If
             Next
@@ -356,6 +358,8 @@ Rtn_3:
                         ' order-creation dates are zeroed so that store does not inherit the
                         ' edited store's dates.
                         .mudtSYOHN_H(0).mlngCD = glngJAN
+                        Dim intZHADATE As Integer = .mudtSYOHN_H(0).mintZHADATE
+                        Dim intHATDATE As Integer = .mudtSYOHN_H(0).mintHATDATE
                         '■2012.12.15 Add
                         If intTenpo <> gintTENPO Then
                             ''初回作成日,発注作成日
@@ -367,6 +371,8 @@ Rtn_3:
                         strSQL = ""                         ''SQL文初期化
                         .Sub発注商品_新規_SQL(strSQL)
                         m_blnRtn = .FncSQL_write_Exec_No(strSQL)
+                        .mudtSYOHN_H(0).mintZHADATE = intZHADATE
+                        .mudtSYOHN_H(0).mintHATDATE = intHATDATE
 
                     Else
                         m_blnRtn = False
@@ -380,10 +386,12 @@ Rtn_3:
                     ' quantity are left out of the update, so each store keeps its own values.
                     .mudtSYOHN_H(0).mintTENPO = intTenpo
                     .mudtSYOHN_H(0).mlngCd = glngJAN
+                    Dim bln前回仕入先 As Boolean = .mbln有効(FLD_SYOHN_H.前回仕入先CD)
+                    Dim bln発注残 As Boolean = .mbln有効(FLD_SYOHN_H.発注残数量)
                     '■2012.12.15 Add
                     If intTenpo <> gintTENPO Then
-                        ' These flags are not switched back on in this function, so they remain
-                        ' off for any later call on gobjSyohn_h.
+                        ' These flags are switched back to their earlier values after the update
+                        ' below.
                         .mbln有効(FLD_SYOHN_H.前回仕入先CD) = False
                         .mbln有効(FLD_SYOHN_H.発注残数量) = False
                     End If
@@ -394,6 +402,8 @@ Rtn_3:
                     strSQL = ""                         ''SQL文初期化
                     .Sub発注商品_変更_SQL(strSQL)
                     m_blnRtn = .FncSQL_write_Exec_No(strSQL)
+                    .mbln有効(FLD_SYOHN_H.前回仕入先CD) = bln前回仕入先
+                    .mbln有効(FLD_SYOHN_H.発注残数量) = bln発注残
 
                 Case 3
                     .mintKaisya = gintIni会社
@@ -496,7 +506,9 @@ EndRoutine:
                 .mudtSYRITU(0).mintTNMTNO = gintIni端末
                 .mudtSYRITU(0).mstrPGMID = gstrPGMID
             End With
-            gobjSyritu.FncSYritu_Insert_Sub(m_TaxKBNo)
+            If gobjSyritu.FncSYritu_Insert_Sub(m_TaxKBNo) = False Then
+                Return False
+            End If
         End If
 
         Return True
@@ -639,10 +651,13 @@ EndRoutine:
                     If .FncSQL_write_Exec_No(strSQL) = True Then
 
                         strSQL = ""                 ''SQL文初期化
-                        ' mudtSYOHN(0) is not reset between stores, so once a store other than
-                        ' gintTENPO zeroes the update, first-creation and order-creation dates,
-                        ' they stay 0 for every store later in the loop.
+                        ' mudtSYOHN(0) is not reset between stores; a store other than gintTENPO
+                        ' zeroes the update, first-creation and order-creation dates, and they are
+                        ' put back once that store has been processed.
                         .mudtSYOHN(0).mintTENPO = m_lngTenpoCD
+                        Dim intUDATE As Integer = .mudtSYOHN(0).mintUDATE
+                        Dim intSSDATE As Integer = .mudtSYOHN(0).mintSSDATE
+                        Dim intESDATE As Integer = .mudtSYOHN(0).mintESDATE
                         '■2012.12.15 Add
                         If m_lngTenpoCD <> gintTENPO Then
                             .mudtSYOHN(0).mintUDATE = 0                                    ''最終更新日
@@ -661,7 +676,10 @@ EndRoutine:
                                     If FncSetMFマスター処理(1, m_lngTenpoCD) = True Then
                                         If FncEOSCDマスター処理(1, m_lngTenpoCD) = True Then
                                             If Fnc発注商品マスター処理(1, m_lngTenpoCD, gudtTenpo(i).bln発注get) = True Then
-                                                Fnc新規処理 = FncLastSiire_Main(m_lngTenpoCD)
+                                                If FncLastSiire_Main(m_lngTenpoCD) = False Then Fnc新規処理 = False
+                                                .mudtSYOHN(0).mintUDATE = intUDATE
+                                                .mudtSYOHN(0).mintSSDATE = intSSDATE
+                                                .mudtSYOHN(0).mintESDATE = intESDATE
                                                 GoTo RTN_1
                                             Else
                                                 Return False
@@ -776,11 +794,14 @@ RTN_1:
                     .mudtSYOHN(0).mintTENPO = m_lngTenpoCD
                     .mudtSYOHN(0).mlngCD = glngJAN
 
+                    .mbln有効(FLD_SYOHN.無し発注サイズ単位素数) = mbln有効(FIELD_NO.LastSire)
+                    .mbln有効(FLD_SYOHN.社内名) = mbln有効(FIELD_NO.temp1)
+                    .mbln有効(FLD_SYOHN.社内区分) = mbln有効(FIELD_NO.temp2)
                     '■2012.12.15 Add
                     If m_lngTenpoCD <> gintTENPO Then
                         ' These flags are cleared for stores other than gintTENPO so those columns
-                        ' keep each store's own values; they stay off for later stores in the loop
-                        ' until they are restored after it.
+                        ' keep each store's own values; they are set from the form's own flags
+                        ' again for each fetched store and after the loop.
                         .mbln有効(FLD_SYOHN.無し発注サイズ単位素数) = False
                         .mbln有効(FLD_SYOHN.社内名) = False
                         .mbln有効(FLD_SYOHN.社内区分) = False

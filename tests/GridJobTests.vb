@@ -95,6 +95,14 @@ Public Class GridJobTests
             SubCellInput(frm, mrs, "2", 1, "数量")
             Assert.Equal("3 \330.00 \550 \132.00 \220", FncTotals(frm))
 
+            '１行目の書込みをＤＢが断ると、２行目が書けても何も残らない
+            FncExec("ALTER TABLE SETMF ADD CONSTRAINT H10_NG CHECK (CD <> " & mlngSet & " OR GYO <> 1) NOT VALID")
+            Try
+                SubKey(frm, Keys.F12)
+            Finally
+                FncExec("ALTER TABLE SETMF DROP CONSTRAINT H10_NG")
+            End Try
+            Assert.Equal(0L, FncCount("SETMF", "CD = " & mlngSet))
             SubKey(frm, Keys.F12)
             Assert.Equal({"1 " & mlngA & " 1.00 66.00 110.00 60.00 100.00", "2 " & mlngB & " 2.00 132.00 220.00 120.00 200.00"},
                          FncRows("SELECT GYO, JAN, KOSU, DKINS, UKINS, DKIN, UKIN FROM SETMF WHERE KAISYA = 1 AND TENPO = 1 AND CD = " & mlngSet & " ORDER BY GYO"))
