@@ -194,9 +194,10 @@ Partial Public Class FrmH1210NE
 
                         Case 1  ' 追加
 
-                            ' The results of these calls are discarded, so every path returns
-                            ' True.
-                            Call .Fnc新規処理()
+                            ' A failed call sets the result to False.
+                            If .Fnc新規処理() = False Then
+                                Fnc実行処理_速報商品 = False
+                            End If
 
                         Case 2  ' 変更
 
@@ -204,17 +205,23 @@ Partial Public Class FrmH1210NE
                             ' value turns a change into a delete.
                             If CInt(Val(Trim(txt削除日.Text))) = 0 Then
 
-                                Call .Fnc変更処理()
+                                If .Fnc変更処理() = False Then
+                                    Fnc実行処理_速報商品 = False
+                                End If
 
                             Else
 
-                                Call .Fnc削除処理()
+                                If .Fnc削除処理() = False Then
+                                    Fnc実行処理_速報商品 = False
+                                End If
 
                             End If
 
                         Case 3  ' 削除
 
-                            Call .Fnc削除処理()
+                            If .Fnc削除処理() = False Then
+                                Fnc実行処理_速報商品 = False
+                            End If
 
                     End Select
 

@@ -178,15 +178,17 @@ Public Class ChangeJobTests
             Assert.StartsWith("仕入単品ｺｰﾄﾞ=100001 は既に 商品ｺｰﾄﾞ=4900000000016 で", mlstMsg.Last())
             SubInput(frm, "txt仕入単品CD1_0", "100052")
 
-            '送信ファイルの書込みをＤＢが断ると、先に書いた商品も残らない
-            FncExec("ALTER TABLE SSYOHN ADD CONSTRAINT H10_NG CHECK (CD <> " & lngJAN & ") NOT VALID")
-            Try
-                SubKey(frm, Keys.F12)
-            Finally
-                FncExec("ALTER TABLE SSYOHN DROP CONSTRAINT H10_NG")
-            End Try
-            Assert.Equal("変更前", FncScalar("SELECT NM FROM SYOHN WHERE CD = " & lngJAN))
-            Assert.Equal(0L, FncCount("SYOHNPR", "CD = " & lngJAN))
+            '送信ファイル・速報商品の書込みをＤＢが断ると、先に書いた商品も残らない
+            For Each strTable As String In {"SSYOHN", "BSYOHN"}
+                FncExec("ALTER TABLE " & strTable & " ADD CONSTRAINT H10_NG CHECK (CD <> " & lngJAN & ") NOT VALID")
+                Try
+                    SubKey(frm, Keys.F12)
+                Finally
+                    FncExec("ALTER TABLE " & strTable & " DROP CONSTRAINT H10_NG")
+                End Try
+                Assert.Equal("変更前", FncScalar("SELECT NM FROM SYOHN WHERE CD = " & lngJAN))
+                Assert.Equal(0L, FncCount("SYOHNPR", "CD = " & lngJAN))
+            Next
 
             '画面はそのまま。もう一度 F12 で書ける
             Assert.Equal(lngJAN.ToString(), FncTxt(frm, "txt商品").Text)
