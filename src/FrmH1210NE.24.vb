@@ -45,17 +45,17 @@ Partial Public Class FrmH1210NE
 
                 ' Order is .jpg first, then .bmp, then the shared NON_IMAGE picture.
                 If File.Exists(wfil_file) Then
-                    Dim fs As New FileStream(wfil_file, FileMode.Open, FileAccess.Read)
+                    Dim fs As New MemoryStream(File.ReadAllBytes(wfil_file))
                     PicImage.Image = Image.FromStream(fs)
                     fs = Nothing
                     gblnImage_Get = True
                 ElseIf File.Exists(wfil_file2) Then
-                    Dim fs As New FileStream(wfil_file2, FileMode.Open, FileAccess.Read)
+                    Dim fs As New MemoryStream(File.ReadAllBytes(wfil_file2))
                     PicImage.Image = Image.FromStream(fs)
                     fs = Nothing
                     gblnImage_Get = True
                 ElseIf File.Exists(wfil_nothing) Then
-                    Dim fs As New FileStream(wfil_nothing, FileMode.Open, FileAccess.Read)
+                    Dim fs As New MemoryStream(File.ReadAllBytes(wfil_nothing))
                     PicImage.Image = Image.FromStream(fs)
                     fs = Nothing
                 Else
