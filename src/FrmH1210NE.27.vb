@@ -615,6 +615,7 @@ Partial Public Class FrmH1210NE
                 Call Sub商品参照表示_Get(.mudtOutSYOHN(0).intTENPO, .mudtOutSYOHN(0).lngCD)
                 frm = Nothing
             End If
+            .Dispose()
         End With
 
     End Sub

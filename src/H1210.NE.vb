@@ -445,6 +445,7 @@ Partial Public Class FrmH1210NE
 
                         .mblnMultiSelect = False    '単一選択用パラメータ
                         .ShowDialog()
+                        .Dispose()
                     End With
 
                     If objSYOHN_SELECT.mblnOutFlag = True Then
