@@ -176,6 +176,7 @@ Partial Public Class FrmH1210NE
         If aryERR <> "" Then
             MessageBox.Show(aryERR, "確認", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Close()
+            Exit Sub
         End If
 
 
