@@ -183,6 +183,7 @@ Partial Public Class FrmH1210NE
                         frmパス.Dispose()
                         Exit Sub
                     End If
+                    frmパス.Dispose()
                 End If
 
                 mint処理区分 = 3
