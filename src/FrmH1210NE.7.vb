@@ -65,6 +65,7 @@ Partial Public Class FrmH1210NE
                         frmInput = Nothing
 
                     End If
+                    .Dispose()
                 End With
 
             Case Else
@@ -146,6 +147,7 @@ Partial Public Class FrmH1210NE
 
                                 ' The department read failed, so no dialog is shown and nothing on
                                 ' the screen changes.
+                                .Dispose()
                                 Exit Sub
                             End If
                         Case "txt企画コード1"
@@ -314,6 +316,7 @@ Partial Public Class FrmH1210NE
                     ElseIf intTag = 0 Then
                         Call subFkey_Function()
                     End If
+                    .Dispose()
                     frmInput = Nothing
                 End With
         End Select
@@ -386,6 +389,7 @@ Partial Public Class FrmH1210NE
                             SubEnd_Key_Down(F実行)
                         End If
                     End If
+                    .Dispose()
 
                 End With
         End Select
