@@ -77,10 +77,10 @@ Partial Public Class FrmH1210NE
                     txt商品.Focus()
                     txt商品.SelectAll()
                     mblnERR_On = True
-                    mblnChk_Cancel = True
+                    mblnChk_Cancel = False
                     mblnEnd = True
-                    ' Exit Sub skips the reset at the end, so mblnChk_Cancel stays True after
-                    ' a failed JAN check and the next LostFocus also skips its checks.
+                    ' Exit Sub skips the reset at the end, so mblnChk_Cancel is cleared here
+                    ' and the next LostFocus checks the new code.
                     Exit Sub
                 End If
 

@@ -177,6 +177,9 @@ Public Class NewJobTests
             Assert.Equal("チェックデジットが正しくありません。", mlstMsg.Last())
             Assert.Equal("", FncTxt(frm, "txt商品").Text)
             Assert.False(frm.CntFP.mcntFPintF_FUNC(12))
+            '次に入れた正しいコードは調べて読む
+            SubInput(frm, "txt商品", "4901234111059")
+            Assert.True(frm.CntFP.mcntFPintF_FUNC(12))
         Finally
             SubEnd(frm)
         End Try
