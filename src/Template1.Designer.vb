@@ -353,7 +353,7 @@ Partial Public Class Template1
         Me.原単価.InterceptArrowKeys = False
         Me.原単価.Location = New System.Drawing.Point(606, 0)
         Me.原単価.Maximum = New Decimal(New Integer() {9999999, 0, 0, 0})
-        Me.原単価.Minimum = New Decimal(New Integer() {99999999, 0, 0, -2147483648})
+        Me.原単価.Minimum = New Decimal(New Integer() {9999999, 0, 0, -2147483648})
         Me.原単価.Name = "原単価"
         Me.原単価.ShowSpinButton = GrapeCity.Win.MultiRow.CellButtonVisibility.ShowForCurrentCell
         Me.原単価.ShowSpinButtonInEditState = False
