@@ -252,7 +252,7 @@ Partial Public Class Template売価
         CellStyle11.DisabledForeColor = System.Drawing.SystemColors.GrayText
         CellStyle11.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         CellStyle11.ForeColor = System.Drawing.SystemColors.WindowText
-        CellStyle11.Format = "#0"
+        CellStyle11.Format = "#0.00"
         CellStyle11.ImeMode = System.Windows.Forms.ImeMode.NoControl
         CellStyle11.ImeSentenceMode = GrapeCity.Win.MultiRow.ImeSentenceMode.Disabled
         CellStyle11.TextAlign = GrapeCity.Win.MultiRow.MultiRowContentAlignment.MiddleRight

@@ -378,7 +378,7 @@ Partial Class Template売価SUB
         CellStyle12.DisabledForeColor = System.Drawing.SystemColors.GrayText
         CellStyle12.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         CellStyle12.ForeColor = System.Drawing.SystemColors.WindowText
-        CellStyle12.Format = "#0"
+        CellStyle12.Format = "#0.00"
         CellStyle12.ImeMode = System.Windows.Forms.ImeMode.NoControl
         CellStyle12.ImeSentenceMode = GrapeCity.Win.MultiRow.ImeSentenceMode.NoConversion
         CellStyle12.TextAlign = GrapeCity.Win.MultiRow.MultiRowContentAlignment.MiddleRight
