@@ -1,6 +1,6 @@
 Option Explicit On
 
-Imports com.grapecity.win.multirow
+Imports GrapeCity.Win.MultiRow
 Imports clsCommDB
 
 Partial Public Class FrmH1210NE
