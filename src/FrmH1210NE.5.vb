@@ -557,7 +557,7 @@ chkEND:
                     SubＭrs計算()
 
                     Me.mblnChk_Cancel = True
-                    Me.SelectNextControl(cntTextBox(i), True, True, True, True)
+                    Me.SelectNextControl(tabセット物, True, True, True, True)
 
                 End If
             Case Tab商品.SelectedTab Is tabその他
